@@ -8,27 +8,6 @@ Partial Class frmMain
 #Region "変数宣言をインポート"
 #End Region
 #Region "INIファイルに関する変数"
-    ''' <summary>
-    ''' DllImport with no CharSet marshals strings as ANSI. The Declare Auto below picks the
-    ''' character set at run time.
-    ''' </summary>
-    <DllImport("KERNEL32.DLL")> _
-    Public Shared Function WritePrivateProfileString( _
-    ByVal lpAppName As String, _
-    ByVal lpKeyName As String, _
-    ByVal lpString As String, _
-    ByVal lpFileName As String) _
-    As Integer
-    End Function
-    Declare Auto Function GetPrivateProfileString Lib "KERNEL32.DLL" ( _
-        ByVal lpAppName As String, _
-        ByVal lpKeyName As String, _
-        ByVal lpDefault As String, _
-        ByVal lpReturnedString As System.Text.StringBuilder, _
-        ByVal nSize As Integer, _
-        ByVal lpFileName As String) _
-        As Integer
-
 #End Region
 #Region "ParameterDataGrid基本設定"
 

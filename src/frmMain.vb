@@ -350,32 +350,6 @@ Imports System.Globalization
     ''' or the current directory if used alone.
     ''' </summary>
     Private Const HELPDOCUMENT As String = "Manual.pdf"
-    ''' <summary>
-    ''' Declared without Auto, so the runtime binds the ANSI entry point and converts each string
-    ''' through the system code page, while the two Auto reads below bind the Unicode entry points.
-    ''' Text kept in the INI file should stay within characters that code page can hold. A Nothing
-    ''' key removes the whole section, a Nothing value removes just the key, and a return of zero
-    ''' means the write did not happen.
-    ''' </summary>
-    Public Declare Function WritePrivateProfileString Lib "KERNEL32.DLL" Alias "WritePrivateProfileString" (ByVal lpAppName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Integer
-    ''' <summary>
-    ''' The StringBuilder must have a capacity of at least nSize. The return is the count of
-    ''' characters copied, without the terminator. A value longer than nSize minus one comes back
-    ''' cut short, and a missing key yields lpDefault.
-    ''' </summary>
-    Public Declare Auto Function GetPrivateProfileString Lib "KERNEL32.DLL" Alias "GetPrivateProfileString" (ByVal lpAppName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As System.Text.StringBuilder, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
-    ''' <summary>
-    ''' Returns nDefault when the section or key is absent, so the default the caller picks is also
-    ''' what marks a missing value.
-    ''' </summary>
-    Public Declare Auto Function GetPrivateProfileInt Lib "KERNEL32.DLL" Alias "GetPrivateProfileInt" (ByVal lpAppName As String, ByVal lpKeyName As String, ByVal nDefault As Integer, ByVal lpFileName As String) As Integer
-    ''' <summary>
-    ''' Bound by name to the ANSI entry point. wParam and lParam are Int32, so only integer message
-    ''' arguments fit this signature, not pointers or strings.
-    ''' </summary>
-    Private Declare Function SendMessage Lib "User32.dll" Alias _
-   "SendMessageA" (ByVal hWnd As IntPtr, ByVal wMsg As Int32, _
-   ByVal wParam As Int32, ByVal lParam As Int32) As Int32
 
     ''' <summary>
     ''' Typed Object under Option Strict Off, so members called on it are bound at run time. A

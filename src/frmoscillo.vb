@@ -51,6 +51,14 @@ Public Class frmoscillo
         AddHandler Load, AddressOf test_Load
     End Sub
 
+    ''' <summary>Selects each scale's default, so no scale is 0 when the trace is drawn.</summary>
+    Private Sub test_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+        cmbPos.SelectedIndex = 2
+        cmbVel.SelectedIndex = 5
+        cmbTql.SelectedIndex = 3
+        cmbTime.SelectedIndex = 0
+    End Sub
+
     Public Property PosData() As Integer
         Set(ByVal value As Integer)
             pos_data = value

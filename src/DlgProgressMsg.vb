@@ -1,0 +1,2 @@
+Public Class DlgProgressMsg
+End Class

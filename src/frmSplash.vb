@@ -1,0 +1,27 @@
+Public Class frmSplash
+
+    Private Sub frmSplash_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        lblProduct.Text = My.Resources.TITLEPRODUCT1 & vbCrLf & My.Resources.TITLEPRODUCT2
+        lblVersion.Text = My.Resources.TITLEVERSION & " " & My.Resources.FRM_VERISON_X1 & vbCrLf & My.Resources.FRM_VERISON_X2
+        lblCompany.Text = My.Resources.TITLECOMPANY & " " & My.Resources.FRM_COMPANY_X1 & vbCrLf & My.Resources.FRM_COMPANY_X2
+        lblComment.Text = My.Resources.TITLECOMMENT & " " & My.Resources.FRM_COMMENT_X1 & vbCrLf & My.Resources.FRM_COMMENT_X2
+    End Sub
+
+    ' Called from frmMain_Load on the main thread; the splash runs on its own thread.
+    Friend Sub SetMessage(ByVal msg As String)
+        If (Me.IsDisposed = True _
+            OrElse Me.IsHandleCreated = False) Then
+            Exit Sub
+        End If
+
+        If (Me.InvokeRequired = True) Then
+            Me.Invoke(New EventHandler(AddressOf SetData), msg, Nothing)
+        Else
+            SetData(msg, Nothing)
+        End If
+    End Sub
+
+    Private Sub SetData(ByVal sender As Object, ByVal e As System.EventArgs)
+        lblMessage.Text = sender
+    End Sub
+End Class

@@ -1,0 +1,11 @@
+#!/usr/bin/env bash
+# Builds the program, the drive stand-in and the tests, then runs the tests under Mono and Xvfb.
+# The runner is copied beside the tests, so the program finds its files beside "its" executable.
+set -eu
+cd "$(dirname "$0")/.."
+dotnet build -nologo -v q stubs/DriveStandIn/DriveStandIn.vbproj
+dotnet build -nologo -v q tests/MasterOfSVnetII.Tests/MasterOfSVnetII.Tests.vbproj
+out=tests/MasterOfSVnetII.Tests/bin/Debug/net48
+cp "$HOME"/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.* "$out/"
+cd "$out"
+MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x1024x24" mono xunit.console.exe MasterOfSVnetII.Tests.dll -parallel none -noshadow "$@"
