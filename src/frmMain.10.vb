@@ -72,7 +72,7 @@ Partial Friend Class frmMain
         End If
     End Sub
 
-    ''' <summary>Writes the settings on the Environment page to the ini file.</summary>
+    ''' <summary>Writes the settings on the Environment page and the parameter selection to the ini file.</summary>
     Private Sub subIniFileCreate()
         WritePrivateProfileString(My.Resources.KEYCOMSET, "COMPort", (cmbComPort.SelectedIndex + 1).ToString, mIniFileName)
         WritePrivateProfileString(My.Resources.KEYCOMSET, "BaudRate", (cmbBaudRate.SelectedIndex + 1).ToString, mIniFileName)
@@ -81,6 +81,7 @@ Partial Friend Class frmMain
         WritePrivateProfileString(My.Resources.KEYFILEPATH, "PrgFilePath", txtPRGFile.Text, mIniFileName)
         WritePrivateProfileString(My.Resources.KEYFILEPATH, "StdFilePath", txtSTDFile.Text, mIniFileName)
         WritePrivateProfileString(My.Resources.KEYFILEPATH, "RptFilePath", txtRPTFile.Text, mIniFileName)
+        Call subsplWriteFunc()
     End Sub
 
     ''' <summary>The PC-to-gateway line speed from cmbApBaudRate, 8 data bits, no parity, 1 stop bit.</summary>

@@ -53,10 +53,10 @@ Friend NotInheritable Class App
     Implements IDisposable
 
     Private ReadOnly mThread As Thread
-    Public ReadOnly Main As frmMain
+    Public Main As frmMain
 
     Public Sub New(ByVal admin As Boolean)
-        mThread = New Thread(Sub() Call New Global.MasterOfSVnetII.My.MyApplication().Run(New String() {}))
+        mThread = New Thread(Sub() Global.MasterOfSVnetII.My.MyApplication.Main(New String() {}))
         mThread.SetApartmentState(ApartmentState.STA)
         mThread.IsBackground = True
         mThread.Start()
@@ -85,6 +85,7 @@ Friend NotInheritable Class App
                     Main = Find(Of frmMain)()
                     Return Main IsNot Nothing AndAlso Main.Visible
                 End Function, 30)
+        Until(Function() Main.Text.Contains(" - Version "), 30)
     End Sub
 
     Public Shared Function Find(Of T As Form)() As T

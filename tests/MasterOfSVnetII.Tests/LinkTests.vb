@@ -1,0 +1,53 @@
+Imports System.IO
+Imports Xunit
+
+''' <summary>The start of the program, and the search, connection and watch of a drive (issues 5 and 6).</summary>
+Public Class LinkTests
+
+    Private Shared ReadOnly IniFile As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Setting.ini")
+
+    <Fact>
+    Public Sub AdministratorStartShowsEveryPageReadsTheWorkbookAndCreatesTheIni()
+        File.Delete(IniFile)
+        Using app As New App(True)
+            Assert.Equal("MasterOfSVnetII - Version 1.00(Administrator)", app.Ask(Function() app.Main.Text))
+            Assert.Equal(8, app.Ask(Function() app.Main.SSTab1.TabCount))
+            Assert.True(app.Ask(Function() app.Main._Command9_4.Enabled))
+            Assert.True(gDataPara.Length > 0)
+            Assert.Equal("Start", app.Ask(Function() app.Main.Command1.Text))
+        End Using
+        Assert.Contains("COMPort=1", File.ReadAllText(IniFile))
+    End Sub
+
+    <Fact>
+    Public Sub UserStartRemovesTheInspectionPageAndTheAdministratorButtons()
+        Using app As New App(False)
+            Assert.EndsWith("(User)", app.Ask(Function() app.Main.Text))
+            Assert.Equal(7, app.Ask(Function() app.Main.SSTab1.TabCount))
+            Assert.False(app.Ask(Function() app.Main.SSTab1.TabPages.Contains(app.Main._Tab_Inspection)))
+            Assert.False(app.Ask(Function() app.Main._Command9_2.Enabled Or app.Main._Command9_4.Enabled))
+            Assert.False(CBool(Settings_Us.Default("AttID_210")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SearchFindsTheDrivesConnectsAndShowsTheirValues()
+        Using drive As New Drive("1,5"), app As New App(True)
+            Assert.Equal("2 drive(s) found.", app.Connect())
+            Assert.Equal("1234", app.Ask(Function() app.Main.LblNetData(3).Text))
+            app.Until(Function() app.Main.Text5(4).Text = "240" And app.Main.Text5(3).Text = "35")
+            Assert.Equal("Stop", app.Ask(Function() app.Main.Command1.Text))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ASilentDriveDropsTheLink()
+        Using drive As New Drive(), app As New App(True)
+            app.Connect()
+            drive.Halt()
+            Assert.Equal("No response from the drive.", App.Answer())
+            app.Until(Function() app.Main.Command1.Text = "Start")
+        End Using
+    End Sub
+
+End Class
