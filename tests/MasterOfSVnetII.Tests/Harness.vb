@@ -56,6 +56,7 @@ Friend NotInheritable Class App
     Public Main As frmMain
 
     Public Sub New(ByVal admin As Boolean)
+        ResetGlobals()
         mThread = New Thread(Sub() Global.MasterOfSVnetII.My.MyApplication.Main(New String() {}))
         mThread.SetApartmentState(ApartmentState.STA)
         mThread.IsBackground = True
@@ -86,6 +87,15 @@ Friend NotInheritable Class App
                     Return Main IsNot Nothing AndAlso Main.Visible
                 End Function, 30)
         Until(Function() Main.Text.Contains(" - Version "), 30)
+    End Sub
+
+    ''' <summary>The globals as a new process starts with them: zero, and what their declarations make.</summary>
+    Private Shared Sub ResetGlobals()
+        Dim globals As Type = GetType(Global.MasterOfSVnetII.modGlobal)
+        For Each field As Reflection.FieldInfo In globals.GetFields(Reflection.BindingFlags.Public Or Reflection.BindingFlags.Static)
+            field.SetValue(Nothing, If(field.FieldType.IsValueType, Activator.CreateInstance(field.FieldType), Nothing))
+        Next
+        globals.TypeInitializer.Invoke(Nothing, Nothing)
     End Sub
 
     Public Shared Function Find(Of T As Form)() As T
