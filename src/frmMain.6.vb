@@ -1410,11 +1410,11 @@ Partial Friend Class frmMain
                         'Parameter Read Complete procedure（読み込んだ値を表示）
                         If RxData(1) = TxData(1) And ListProperty(ListIndex) > 0 Then
                             If RxDataLength < 3 Then
-                                ListProperty(RW_Count) = 0
+                                ListProperty(ListIndex) = 0
                                 Text2(ListIndex).Text = ""
                                 Text2(ListIndex).BackColor = Def_Color
                             Else
-                                ListProperty(RW_Count) = RxDataLength - 2
+                                ListProperty(ListIndex) = RxDataLength - 2
 
                                 If marryMenuCnt(ListIndex) = False Then
                                     Text2(ListIndex).Text = funcDecToHex(GetData, CByte(mtglbtnArry(ListIndex).Tag)).ToString

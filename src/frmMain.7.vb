@@ -379,7 +379,7 @@ fncIsInteger_Error:
 				Return True
 			End If
 			For intSet = 2 To Len(strVal)
-				If InStr(CStr("-"), Mid(strVal, intSet, 1)) > 1 Then
+				If InStr(CStr("-"), Mid(strVal, intSet, 1)) > 0 Then
 					Return False
 				End If
 			Next intSet

@@ -156,6 +156,18 @@ Friend NotInheritable Class App
         Return text
     End Function
 
+    ''' <summary>The user presses a key in the control (its KeyPress event), e.g. ChrW(13) for Enter.</summary>
+    Public Sub Press(ByVal box As Control, ByVal key As Char)
+        [Do](Sub() GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, New Object() {New KeyPressEventArgs(key)}))
+    End Sub
+
+    ''' <summary>Calls a private member of frmMain that touches no control, on a form that is not built.</summary>
+    Public Shared Function Member(ByVal name As String, ByVal ParamArray args() As Object) As Object
+        Dim form As Object = Runtime.Serialization.FormatterServices.GetUninitializedObject(GetType(frmMain))
+        GC.SuppressFinalize(form)
+        Return GetType(frmMain).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, args)
+    End Function
+
     ''' <summary>Connects to the drive: the search opens the port, finds the drives and starts polling.</summary>
     Public Function Connect() As String
         [Do](Sub() Main.Command7.PerformClick())
