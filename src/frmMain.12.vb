@@ -277,9 +277,13 @@ Partial Friend Class frmMain
         subSelectFolder(txtRPTFile, "RptFilePath")
     End Sub
 
-    ''' <summary>Opens the manual beside the program.</summary>
+    ''' <summary>Opens the manual beside the program; without a viewer for it (Mono would end the program) says where it is.</summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Process.Start(mMyPath & HELPDOCUMENT)
+        Try
+            Process.Start(mMyPath & HELPDOCUMENT)
+        Catch ex As System.ComponentModel.Win32Exception
+            MsgBox(mMyPath & HELPDOCUMENT & ControlChars.CrLf & ex.Message, MsgBoxStyle.Exclamation)
+        End Try
     End Sub
 #End Region
 

@@ -86,7 +86,8 @@ Friend NotInheritable Class App
                     Main = Find(Of frmMain)()
                     Return Main IsNot Nothing AndAlso Main.Visible
                 End Function, 30)
-        Until(Function() Main.Text.Contains(" - Version "), 30)
+        ' Until Load has ended Mono runs Invoke on the calling thread (it marks the window's thread after Load).
+        WaitFor(Function() Main.InvokeRequired, 30)
     End Sub
 
     ''' <summary>The globals as a new process starts with them: zero, and what their declarations make.</summary>
@@ -167,6 +168,25 @@ Friend NotInheritable Class App
         GC.SuppressFinalize(form)
         Return GetType(frmMain).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, args)
     End Function
+
+    ''' <summary>Waits for a file or folder dialog (on Mono a form of its own), enters the path as its user does and clicks OK.</summary>
+    Public Shared Sub Choose(ByVal path As String)
+        Dim owner As Reflection.FieldInfo = GetType(CommonDialog).GetNestedType("DialogForm", Reflection.BindingFlags.NonPublic).GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim box As Form = Nothing
+        WaitFor(Function()
+                    box = Forms().FirstOrDefault(Function(f) owner.DeclaringType.IsInstanceOfType(f) AndAlso f.Visible)
+                    Return box IsNot Nothing
+                End Function)
+        Dim dialog As Object = owner.GetValue(box)
+        Act(box, Sub()
+                     If TypeOf dialog Is FolderBrowserDialog Then
+                         CType(dialog, FolderBrowserDialog).SelectedPath = path
+                     Else
+                         CType(GetType(FileDialog).GetField("fileNameComboBox", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialog), ComboBox).Text = path
+                     End If
+                     box.AcceptButton.PerformClick()
+                 End Sub)
+    End Sub
 
     ''' <summary>Connects to the drive: the search opens the port, finds the drives and starts polling.</summary>
     Public Function Connect() As String

@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Windows.Forms
 Imports Xunit
 
 ''' <summary>The start of the program, and the search, connection and watch of a drive (issues 5 and 6).</summary>
@@ -47,6 +48,38 @@ Public Class LinkTests
             drive.Halt()
             Assert.Equal("No response from the drive.", App.Answer())
             app.Until(Function() app.Main.Command1.Text = "Start")
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheNextStartOpensWhereTheLastClosed()
+        Dim spot As New Drawing.Point(60 + Date.Now.Second, 80)
+        Using app As New App(True)
+            app.Do(Sub() app.Main.Location = spot)
+        End Using
+        Using app As New App(True)
+            Assert.Equal(spot, app.Ask(Function() app.Main.Location))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PickingAFoundDriveOnTheMapSwitchesTheLinkToIt()
+        Using drive As New Drive("1,5"), app As New App(True)
+            app.Connect()
+            Dim label As Control = app.Ask(Function() app.Main.MacIDInfGrp.Controls("lblMacId5"))
+            app.Do(Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(label, New Object() {EventArgs.Empty}))
+            app.Until(Function() app.Main.LblNetData(0).Text = "5")
+            Assert.Equal(app.Ask(Function() app.Main.Label13(0).BackColor), app.Ask(Function() label.BackColor))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TheAlarmPageListsTheDrivesAlarmHistory()
+        Using drive As New Drive("1", "23=17" & vbLf & "24=33"), app As New App(True)
+            app.Connect()
+            app.Until(Function() gstrAlarm(3) <> "")
+            app.Do(Sub() app.Main.SSTab1.SelectedTab = app.Main._Tab_Alarm)
+            Assert.Equal("1 00000011 Alarm 11|2 00000021 Alarm 21|3 00000000 |4 00000000 ", app.Ask(Function() String.Join("|", app.Main.LstAlram.Items.Cast(Of ListViewItem).Select(Function(r) String.Join(" ", r.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(c) c.Text))))))
         End Using
     End Sub
 

@@ -1,0 +1,81 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports Xunit
+
+''' <summary>The Environment page and the oscilloscope window (issue 13).</summary>
+Public Class EnvironmentTests
+
+    Private Shared ReadOnly IniFile As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Setting.ini")
+
+    <Fact>
+    Public Sub SavedCommunicationSettingsAreAppliedAndReadByTheNextStart()
+        Try
+            Using app As New App(True)
+                app.Do(Sub()
+                           app.Main.SSTab1.SelectedTab = app.Main._Tab_Environment
+                           app.Main.cmbComPort.SelectedIndex = 1
+                           app.Main.cmbBaudRate.SelectedIndex = 1
+                           app.Main.cmbApBaudRate.SelectedIndex = 4
+                           app.Main.btnDataSave.PerformClick()
+                       End Sub)
+                Assert.Equal("2 19200,n,8,1 1", app.Ask(Function() app.Main.MSComm1.CommPort & " " & app.Main.MSComm1.Settings & " " & app.Main.Combo6.SelectedIndex))
+            End Using
+            Using app As New App(True)
+                Assert.Equal("1 1 1 4 2", app.Ask(Function() String.Join(" ", app.Main.cmbComPort.SelectedIndex, app.Main.cmbBaudRate.SelectedIndex, app.Main.Combo6.SelectedIndex, app.Main.cmbApBaudRate.SelectedIndex, app.Main.MSComm1.CommPort)))
+            End Using
+        Finally
+            File.Delete(IniFile)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AChosenWorkbookAndFolderReachTheIni()
+        Dim workbook As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ParameterData.xlsx")
+        Try
+            Using app As New App(True)
+                app.Do(Sub() app.Main.SSTab1.SelectedTab = app.Main._Tab_Environment)
+                app.Main.BeginInvoke(New Action(Sub() app.Main.btnParaFile.PerformClick()))
+                App.Choose(workbook)
+                app.Main.BeginInvoke(New Action(Sub() app.Main.btnRPTFile.PerformClick()))
+                App.Choose(Path.GetTempPath())
+                app.Until(Function() app.Main.txtRPTFile.Text = Path.GetTempPath())
+                Assert.Equal(workbook, app.Ask(Function() app.Main.txtParaFile.Text))
+            End Using
+            Dim ini As String = File.ReadAllText(IniFile)
+            Assert.Contains("ParaExcel=" & workbook, ini)
+            Assert.Contains("RptFilePath=" & Path.GetTempPath(), ini)
+        Finally
+            File.Delete(IniFile)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TheOscilloscopeSamplesTheDriveIntoItsTraceAndTheCsv()
+        Dim csv As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".csv")
+        Using drive As New Drive("1", "40=1234"), app As New App(True)
+            app.Connect()
+            app.Main.BeginInvoke(New Action(Sub() app.Main.btntest.PerformClick()))
+            Dim scope As frmoscillo = Nothing
+            App.WaitFor(Function()
+                            scope = App.Find(Of frmoscillo)()
+                            Return scope IsNot Nothing
+                        End Function)
+            Assert.Equal("20480 1000 2.5 20", app.Ask(Function() String.Join(" ", scope.cmbPos.Text, scope.cmbVel.Text, scope.cmbTql.Text, scope.cmbTime.Text)))
+            scope.BeginInvoke(New Action(Sub() scope.btnWrite.PerformClick()))
+            App.Choose(csv)
+            App.Act(scope, Sub() scope.btnStart.PerformClick())
+            App.WaitFor(Function() scope.Feedback.Count >= 3)
+            App.Act(scope, Sub()
+                               scope.btnStop.PerformClick()
+                               scope.btnEnd.PerformClick()
+                           End Sub)
+            Assert.Equal(1234, scope.Feedback(0).PosData)
+            app.Until(Function() scope.IsDisposed)
+        End Using
+        Dim lines() As String = File.ReadAllLines(csv)
+        File.Delete(csv)
+        Assert.True(lines.Length >= 4)
+        Assert.StartsWith("1234,0,0,", lines(1))
+    End Sub
+
+End Class
