@@ -43,8 +43,8 @@ Public Class InspectionTests
             LoadLimits(app, drive)
             Run(app, 2, 6, 7)
             app.Until(Function() app.Main.Command8.Text = "Stop")
-            App.Answer(seconds:=30)
-            App.Answer(seconds:=30)
+            App.Answer(seconds:=30) ' connect only the inspected drive
+            App.Answer(seconds:=30) ' the results are saved
             App.Choose("a.rpt")
             Assert.StartsWith("検査終了", App.Answer(seconds:=60))
             Assert.Equal("OK", app.Ask(Function() app.Main.Label13(2).Text))
