@@ -87,7 +87,6 @@ Partial Friend Class frmMain
         Dim menus() As Object = {CntSelect1, CntSelect2, CntSelect3, CntSelect4, CntSelect5, CntSelect6, CntSelect7, CntSelect8}
         Dim modes() As Integer = {0, 1, 2, 3, 4, 5, 13, 15}
         _Text1_0.Text = modes(Array.IndexOf(menus, sender)).ToString
-        mobjLastUsed = sender
     End Sub
 #End Region
 
