@@ -250,8 +250,8 @@ Public Class SelectParaDlg
                 gstrSelectMotorType = mystrArray(1)
             Else
                 MsgBox(My.Resources.FRM_SLTPARA_ERR02, MsgBoxStyle.Exclamation)
-                ' OK_Button carries DialogResult.OK, which would close the form after this
-                ' handler; resetting it to None keeps the dialog open for correction.
+                ' Only the end of this handler closes the form, so the dialog stays open for
+                ' correction.
                 Me.DialogResult = Windows.Forms.DialogResult.None
                 Exit Sub
             End If

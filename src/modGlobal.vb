@@ -82,7 +82,7 @@ Module modGlobal
     'Parameter workbook and its dialogs
     Public gDataPara() As Paramters = New Paramters() {}
     Public gArryAttID(,) As Object = New Object(-1, -1) {}
-    Public gArryDataProc() As Object = New Object() {}
+    Public gArryDataProc() As Object = New Object(1) {}
     ''' <summary>True: administrator; False: user.</summary>
     Public gblnUsrMode As Boolean
     Public gintProductNmae, gintDriveNType, gintDriveEType, gintMotorName, gintMotorNType, gintMotorEType As Integer
