@@ -132,10 +132,11 @@ Partial Class frmMain
             If flgErr = True Then
                 ' Only the exact culture name "ja-JP" uses My.Settings. Every other culture reads
                 ' and writes Settings_Us, so the two stores are kept separately.
+                ' Mono passes the new value as e.OldValue; every shown setting is a Boolean.
                 If mCurrentculture.Name = "ja-JP" Then      ' 日本語環境の場合
-                    My.Settings.Item(e.ChangedItem.Label) = e.OldValue
+                    My.Settings.Item(e.ChangedItem.Label) = Not e.ChangedItem.Value
                 Else                                        ' 他の環境の場合
-                    Settings_Us.Default.Item(e.ChangedItem.Label) = e.OldValue
+                    Settings_Us.Default.Item(e.ChangedItem.Label) = Not e.ChangedItem.Value
                 End If
                 ' エラーメッセージを表示する
                 MsgBox(My.Resources.FRM_MAIN_MSG36, MsgBoxStyle.Critical)

@@ -33,7 +33,7 @@ Public Class DownloadTests
             Dim progress As DlgSetParaMsg = Nothing
             App.WaitFor(Function()
                             progress = App.Find(Of DlgSetParaMsg)()
-                            Return progress IsNot Nothing
+                            Return progress IsNot Nothing AndAlso CStr(progress.Invoke(Function() progress.lblMotorType.Text)) <> ""
                         End Function)
             Assert.Equal("TS0100N0200E001", progress.Invoke(Function() progress.lblMotorType.Text))
             App.WaitFor(Function() CBool(progress.Invoke(Function() progress.btnInitOK.Enabled)), 30)
