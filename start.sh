@@ -15,5 +15,6 @@ for _ in $(seq 50); do [ -e "$dir/com1" ] && [ -e "$dir/drive" ] && break; sleep
 mono "$top/stubs/DriveStandIn/bin/Debug/net48/DriveStandIn.exe" "$dir/drive" "${DRIVE_MACS:-1}" ${DRIVE_VALUES:+"$DRIVE_VALUES"} &
 pids="$pids $!"
 export COM1="$dir/com1" MONO_IOMAP=all
+mkdir -p "$HOME/Desktop"   # the program's file dialogs and paths start at the desktop
 cd "$top/src/bin/Debug/net48"
 if [ -n "${DISPLAY:-}" ]; then mono MasterOfSVnetII.exe; else xvfb-run -a mono MasterOfSVnetII.exe; fi

@@ -8,4 +8,6 @@ dotnet build -nologo -v q tests/MasterOfSVnetII.Tests/MasterOfSVnetII.Tests.vbpr
 out=tests/MasterOfSVnetII.Tests/bin/Debug/net48
 cp "$HOME"/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.* "$out/"
 cd "$out"
+# The program's file dialogs and paths start at the user's desktop, which a bare machine lacks.
+mkdir -p "$HOME/Desktop"
 MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x1024x24" mono xunit.console.exe MasterOfSVnetII.Tests.dll -parallel none -noshadow "$@"
