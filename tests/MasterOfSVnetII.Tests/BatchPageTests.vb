@@ -77,9 +77,8 @@ Public Class BatchPageTests
             app.Main.EndInvoke(Edit(app, 49, "654"))
             app.Do(Sub() app.Main.btnExport.PerformClick())
             Assert.Equal("The parameters were written.", App.Answer(seconds:=120))
-            app.Do(Sub() app.Main.SSTab1.SelectedTab = app.Main._Tab_Parameters)
-            app.Do(Sub() app.Main.Text4.Text = "50")
-            app.Until(Function() app.Main.Text2(0).Text = "654")
+            ParameterPageTests.ReadPage(app, 50)
+            Assert.Equal("654", app.Ask(Function() app.Main.Text2(0).Text))
         End Using
     End Sub
 
