@@ -11,7 +11,7 @@ Public Class DownloadTests
         Dim found As SelectParaDlg = Nothing
         App.WaitFor(Function()
                         found = App.Find(Of SelectParaDlg)()
-                        Return found IsNot Nothing AndAlso found.InvokeRequired
+                        Return found IsNot Nothing
                     End Function)
         dlg = found
         App.Act(dlg, Sub()
@@ -33,7 +33,7 @@ Public Class DownloadTests
             Dim progress As DlgSetParaMsg = Nothing
             App.WaitFor(Function()
                             progress = App.Find(Of DlgSetParaMsg)()
-                            Return progress IsNot Nothing AndAlso CStr(progress.Invoke(Function() progress.lblMotorType.Text)) <> ""
+                            Return progress IsNot Nothing
                         End Function)
             Assert.Equal("TS0100N0200E001", progress.Invoke(Function() progress.lblMotorType.Text))
             App.WaitFor(Function() CBool(progress.Invoke(Function() progress.btnInitOK.Enabled)), 30)

@@ -58,7 +58,7 @@ Public Class EnvironmentTests
             Dim scope As frmoscillo = Nothing
             App.WaitFor(Function()
                             scope = App.Find(Of frmoscillo)()
-                            Return scope IsNot Nothing AndAlso CStr(scope.Invoke(Function() scope.cmbTime.Text)) <> ""
+                            Return scope IsNot Nothing
                         End Function)
             Assert.Equal("20480 1000 2.5 20", app.Ask(Function() String.Join(" ", scope.cmbPos.Text, scope.cmbVel.Text, scope.cmbTql.Text, scope.cmbTime.Text)))
             scope.BeginInvoke(New Action(Sub() scope.btnWrite.PerformClick()))

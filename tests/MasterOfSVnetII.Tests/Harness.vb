@@ -86,8 +86,6 @@ Friend NotInheritable Class App
                     Main = Find(Of frmMain)()
                     Return Main IsNot Nothing AndAlso Main.Visible
                 End Function, 30)
-        ' Until Load has ended Mono runs Invoke on the calling thread (it marks the window's thread after Load).
-        WaitFor(Function() Main.InvokeRequired, 30)
     End Sub
 
     ''' <summary>The globals as a new process starts with them: zero, and what their declarations make.</summary>
@@ -99,9 +97,10 @@ Friend NotInheritable Class App
         globals.TypeInitializer.Invoke(Nothing, Nothing)
     End Sub
 
+    ''' <summary>The open form of type T once its Load has ended: until then Mono runs Invoke on the calling thread (it marks the window's thread after Load).</summary>
     Public Shared Function Find(Of T As Form)() As T
         For Each f As Form In Forms()
-            If TypeOf f Is T AndAlso f.IsHandleCreated Then Return CType(f, T)
+            If TypeOf f Is T AndAlso f.IsHandleCreated AndAlso f.InvokeRequired Then Return CType(f, T)
         Next
         Return Nothing
     End Function
