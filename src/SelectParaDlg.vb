@@ -270,7 +270,7 @@ Public Class SelectParaDlg
 
             ' 32767 is the largest Short value, the type the serial number is stored in.
             If Val(txtSerialNo.Text) <= 32767 Then
-                gshtSerialNo = CShort(txtSerialNo.Text)
+                gshtSerialNo = CShort(Val(txtSerialNo.Text))
             Else
                 MsgBox(My.Resources.FRM_SLTPARA_ERR03, MsgBoxStyle.Exclamation)
                 ' Same reset, so an out-of-range serial number leaves the dialog open.

@@ -72,7 +72,7 @@ Partial Friend Class frmMain
         End If
     End Sub
 
-    ''' <summary>Writes the settings on the Environment page and the parameter selection to the ini file.</summary>
+    ''' <summary>Writes the settings on the Environment page to the ini file.</summary>
     Private Sub subIniFileCreate()
         WritePrivateProfileString(My.Resources.KEYCOMSET, "COMPort", (cmbComPort.SelectedIndex + 1).ToString, mIniFileName)
         WritePrivateProfileString(My.Resources.KEYCOMSET, "BaudRate", (cmbBaudRate.SelectedIndex + 1).ToString, mIniFileName)
@@ -81,7 +81,6 @@ Partial Friend Class frmMain
         WritePrivateProfileString(My.Resources.KEYFILEPATH, "PrgFilePath", txtPRGFile.Text, mIniFileName)
         WritePrivateProfileString(My.Resources.KEYFILEPATH, "StdFilePath", txtSTDFile.Text, mIniFileName)
         WritePrivateProfileString(My.Resources.KEYFILEPATH, "RptFilePath", txtRPTFile.Text, mIniFileName)
-        Call subsplWriteFunc()
     End Sub
 
     ''' <summary>The PC-to-gateway line speed from cmbApBaudRate, 8 data bits, no parity, 1 stop bit.</summary>
@@ -104,6 +103,7 @@ Partial Friend Class frmMain
             boxes.Add(mGainCommand(i))
         Next
         boxes.Add(Text4)
+        boxes.Add(SelectParaDlg.txtSerialNo)
         boxes.AddRange(mServoCommand)
         For Each box As System.Windows.Forms.TextBox In boxes
             AddHandler box.TextChanged, AddressOf TextBoxes_TextChanged
@@ -112,16 +112,16 @@ Partial Friend Class frmMain
         Next
     End Sub
 
-    ''' <summary>The overall verdict of the checked inspection items, in the status bar.</summary>
+    ''' <summary>The overall verdict of the checked inspection items (not Make report), in the status bar.</summary>
     Private Sub subAllTestResult()
         Dim i As Short
         Dim blnOK As Boolean = True
         For i = 0 To 8
-            If Check3(i).Visible And Check3(i).CheckState = CheckState.Checked And Label13(i).Text <> "OK" Then
+            If i <> 7 And Check3(i).Visible And Check3(i).CheckState = CheckState.Checked And Label13(i).Text <> "OK" Then
                 blnOK = False
             End If
         Next
-        ToolStripStatusLabel1.Text = "Inspection: " & If(blnOK, "OK", "NG")
+        ToolStripStatusLabel1.Text = If(blnOK, "OK", "NG")
         ToolStripStatusLabel1.BackColor = If(blnOK, BlueColor, RedColor)
     End Sub
 
@@ -166,8 +166,11 @@ Partial Friend Class frmMain
         Return funcHexToDec(Convert.ToInt64(strHex, 16), nBytes)
     End Function
 
-    ''' <summary>Lets go of a workbook object; the stand-in holds no COM reference.</summary>
+    ''' <summary>Releases a workbook object where it is a COM object, then lets go of it.</summary>
     Private Sub subMRComObject(ByRef objCom As Object)
+        If Not IsNothing(objCom) AndAlso System.Runtime.InteropServices.Marshal.IsComObject(objCom) Then
+            System.Runtime.InteropServices.Marshal.ReleaseComObject(objCom)
+        End If
         objCom = Nothing
     End Sub
 

@@ -70,7 +70,11 @@ Partial Friend Class frmMain
 			btnExport.Enabled = True
 			btnExclWrite.Enabled = True
 		Catch objExp As System.Exception
-			MsgBox(objExp.Message, MsgBoxStyle.Exclamation)
+			'not a saved grid: no half-filled rows for Write drive or Save file to send on
+			ParaDataGrid.Rows.Clear()
+			btnExport.Enabled = False
+			btnExclWrite.Enabled = False
+			MsgBox(My.Resources.FRM_MAIN_ERR18, MsgBoxStyle.Exclamation)
 		Finally
 			If Not IsNothing(xlsApp) Then xlsApp.Quit()
 			subMRComObject(xlsApp)

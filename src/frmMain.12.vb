@@ -7,11 +7,15 @@ Partial Friend Class frmMain
     ' serves; the states themselves colour the buttons while they run.
 
 #Region "Search, alarm history and tabs"
-    ''' <summary>Not connected, the search opens the port itself (state 20); connected, state 100 starts it.</summary>
+    ''' <summary>
+    ''' Not connected, the search opens the port itself (state 20); connected, state 100 starts it.
+    ''' Either way state 23 closes the port and clicks Start, which then connects again.
+    ''' </summary>
     Private Sub Command7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command7.Click
         If ComState = 0 Then
             ComState = 20
         Else
+            Command1.Text = My.Resources.FRM_MAIN_START
             AddMotorFlag = 1
         End If
     End Sub
@@ -134,11 +138,9 @@ Partial Friend Class frmMain
 
     ''' <summary>Administrator: choose a drive/motor set of the workbook and download it (states 250-261).</summary>
     Private Sub Command9_4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _Command9_4.Click
-        Dim dlgSelect As New SelectParaDlg
-        If dlgSelect.ShowDialog(Me) = System.Windows.Forms.DialogResult.OK AndAlso subSelectParaSet() Then
+        If SelectParaDlg.ShowDialog(Me) = System.Windows.Forms.DialogResult.OK AndAlso subSelectParaSet() Then
             ParametersRequest = 4
         End If
-        dlgSelect.Dispose()
     End Sub
 
     ''' <summary>
@@ -167,6 +169,7 @@ Partial Friend Class frmMain
 #Region "Parameter batch page"
     Private Sub btnImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImport.Click
         ParaDataGrid.Rows.Clear()
+        btnbatch.Checked = False
         miCellindex = 0
         RW_Count = 1
         ParametersRequest = 5

@@ -323,6 +323,7 @@ Partial Friend Class frmMain
             txtSTDFile.Text = mUsrDName
             txtRPTFile.Text = mUsrRName
             Call subIniFileCreate()
+            Call subsplWriteFunc()
         End If
 
         ' Admin mode allows 255 parameters and user mode allows 209. User mode also clears
@@ -334,44 +335,45 @@ Partial Friend Class frmMain
             mUserModeControl = My.Resources.Resources.FRM_MAIN_ADMIN
 
             ' Reload discards any unsaved in-memory changes, so the visibility checks below use
-            ' the persisted values.
-            My.Settings.Reload()
+            ' the persisted values of the store the grid edits.
+            Dim objSettings As Object = DataPropertyGrid.SelectedObject
+            objSettings.Reload()
 
             miParaCnt = 255
 
-            If My.Settings.ParametersCheck = False Then                 'Paraeter Visible disable
+            If objSettings.ParametersCheck = False Then                 'Paraeter Visible disable
                 Check3(8).Visible = False                               '0x00000000
             End If
 
-            If My.Settings.VoltageCheck = False Then                    'Voltage Visible disable
+            If objSettings.VoltageCheck = False Then                    'Voltage Visible disable
                 Check3(0).Visible = False                               '0x00000000
             End If
 
-            If My.Settings.CurrentCheck = False Then                    'Current Visible disable
+            If objSettings.CurrentCheck = False Then                    'Current Visible disable
                 Check3(1).Visible = False                               '0x00000000
             End If
 
-            If My.Settings.SelfCheck = False Then                       'Self-diagnosis Visible disable
+            If objSettings.SelfCheck = False Then                       'Self-diagnosis Visible disable
                 Check3(2).Visible = False                               '0x00000000
             End If
 
-            If My.Settings.TorqueCheck = False Then                     'Torque Visible disable
+            If objSettings.TorqueCheck = False Then                     'Torque Visible disable
                 Check3(3).Visible = False                               '0x00000000
             End If
 
-            If My.Settings.VelocityCheck = False Then                   'Velocity Visible disable
+            If objSettings.VelocityCheck = False Then                   'Velocity Visible disable
                 Check3(4).Visible = False                               '0x00000000
             End If
 
-            If My.Settings.PositionCheck = False Then                   'Potion Visible disable
+            If objSettings.PositionCheck = False Then                   'Potion Visible disable
                 Check3(5).Visible = False                               '0x00000000
             End If
 
-            If My.Settings.BrakeCheck = False Then                      'Brake Visible disable
+            If objSettings.BrakeCheck = False Then                      'Brake Visible disable
                 Check3(6).Visible = False                               '0x00000000
             End If
 
-            If My.Settings.MakeReport = False Then                      'Make Report form Visible disable
+            If objSettings.MakeReport = False Then                      'Make Report form Visible disable
                 Check3(7).Visible = False                               '0x00000000
             End If
 

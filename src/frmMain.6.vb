@@ -441,7 +441,7 @@ Partial Friend Class frmMain
                     If RxData(4) > 127 Then
                         RxData(4) = 127
                     End If
-                    LblNetData(3).Text = RxData(3) + RxData(4) * &H100 + RxData(5) * &H10000 + RxData(6) * 1677216
+                    LblNetData(3).Text = RxData(3) + RxData(4) * &H100 + RxData(5) * &H10000 + RxData(6) * &H1000000
                     LblNetData(3).BackColor = NormalColor
                     ' CShort accepts at most &H7FFF (32767), so larger serial numbers are kept
                     ' as 0 in gshtSerialNo. State 258 writes that value back.
@@ -451,10 +451,10 @@ Partial Friend Class frmMain
                         gshtSerialNo = 0
                     End If
                 ElseIf RxData(2) = 3 Then
-                    ' Shown as whole.hundredths, so 258 gives "2.58". Str puts a leading space
-                    ' before non-negative numbers, and Replace strips it.
+                    ' Shown as whole.hundredths, so 258 gives "2.58" and 105 "1.05". Str puts a
+                    ' leading space before non-negative numbers, and Replace strips it.
                     TxBuffer1 = RxData(4) * &H100 + RxData(3)
-                    LblNetData(4).Text = Replace(Str(TxBuffer1 \ 100) & "." & Str(TxBuffer1 Mod 100), " ", "")
+                    LblNetData(4).Text = Replace(Str(TxBuffer1 \ 100) & "." & VB.Format(TxBuffer1 Mod 100, "00"), " ", "")
                     LblNetData(4).BackColor = NormalColor
                 ElseIf RxData(2) = 18 Then
                     LblNetData(5).Text = Hex(RxData(3) + RxData(4) * &H100).ToString
@@ -1487,8 +1487,8 @@ Partial Friend Class frmMain
 
                     Case 43
                         ' This interprets 20 steps. Command 1 moves through 46-51, command 2
-                        ' repeats, command 3 goes to 49, and anything else (0 is empty) is
-                        ' skipped. Running past step 20 ends the program at 45.
+                        ' repeats, command 3 (END) ends the program at 45, as running past
+                        ' step 20 does, and anything else (0 is empty) is skipped.
                         If Prg_Cmd(StepNumber) = 1 Then
                             Label3(StepNumber).BackColor = NormalColor
                             ComState = 46
@@ -1508,7 +1508,7 @@ Partial Friend Class frmMain
                                 StepNumber = Prg_Return(StepNumber)
                             End If
                         ElseIf Prg_Cmd(StepNumber) = 3 Then
-                            ComState = 49
+                            ComState = 45
                         Else
                             StepNumber = StepNumber + 1
                             If StepNumber > 20 Then
@@ -3773,7 +3773,8 @@ Partial Friend Class frmMain
                                 TxDataLength = 6
                                 TxFlag = 1
                             End If
-                        Else
+                        ElseIf TxFlag = 0 Then
+                            ' A request still out is answered first, and 286 then returns to 100.
                             ComState = 100
                         End If
 
@@ -3791,10 +3792,10 @@ Partial Friend Class frmMain
                             ' Loops back to 285 for the next sample while the scope window is
                             ' open and started.
                             ComState = 285
-                            starttime.Reset()
                         Else
                             ComState = 100
                         End If
+                        starttime.Reset()
                 End Select
             End If
         End If

@@ -83,10 +83,10 @@ Partial Class frmMain
                 ' Parse errors land here, including overflow (for example "256" in a 1-byte row).
                 ' The cell gets back the text saved when editing began, and the Tag keeps its last
                 ' good value.
+                Modify = False
                 ParaDataGrid.Rows(e.RowIndex).Cells("DATAVALUE").Value = mBackupValue
                 ' 前の文字の値を別の文字でセットする
                 ParaDataGrid.Rows(e.RowIndex).Cells("DATAVALUE").Selected = True
-                Modify = False
             End Try
         Else
             Modify = Not Modify

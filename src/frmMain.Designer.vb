@@ -302,6 +302,7 @@ Partial Class frmMain
 			Command16.SetIndex(c16(i), CShort(i))
 		Next
 		Me._Text1_0.ContextMenuStrip = Me.CntMenuStrip
+		Me._Text1_0.ContextMenu = Nothing
 		Me.Command17 = New Button : put(Command17, Frame3, "Command17", "Read all", 370, 20, 90, 26)
 		Me._Label9_0 = New Label : Me._Label9_1 = New Label : Me._Label9_2 = New Label : Me.Label16 = New Label : Me.Label15 = New Label
 		Me._Text5_0 = New TextBox : Me._Text5_1 = New TextBox : Me._Text5_2 = New TextBox : Me.txtDriveTemp = New TextBox : Me.txtPowerVol = New TextBox
@@ -381,7 +382,7 @@ Partial Class frmMain
 		For i = 0 To 9
 			put(l7(i), _Tab_Parameters, "_Label7_" & i, "", 10, 40 + i * 30, 220, 22)
 			put(t2(i), _Tab_Parameters, "_Text2_" & i, "", 235, 41 + i * 30, 120, 20)
-			put(tg(i), _Tab_Parameters, "chkTglNum" & i, "Hex", 360, 39 + i * 30, 50, 24)
+			put(tg(i), _Tab_Parameters, "chkTglNum" & i, My.Resources.FRM_MAIN_DEC, 360, 39 + i * 30, 50, 24)
 			put(c14(i), _Tab_Parameters, "_Command14_" & i, "Write", 415, 39 + i * 30, 60, 24)
 			put(c15(i), _Tab_Parameters, "_Command15_" & i, "Read", 480, 39 + i * 30, 60, 24)
 			l7(i).BorderStyle = BorderStyle.FixedSingle

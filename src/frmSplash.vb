@@ -23,5 +23,7 @@ Public Class frmSplash
 
     Private Sub SetData(ByVal sender As Object, ByVal e As System.EventArgs)
         lblMessage.Text = sender
+        ' Under Mono the splash shares the busy main thread, so the label is repainted here.
+        lblMessage.Refresh()
     End Sub
 End Class

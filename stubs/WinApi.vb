@@ -1,6 +1,6 @@
 ' Stand-in for the Windows API calls the program declares (KERNEL32's INI profile functions and
-' User32's SendMessage): the INI functions read and write the file for real; SendMessage only
-' asks Windows to repaint, so here it does nothing.
+' User32's SendMessage): the INI functions read and write the file for real; SendMessage, which
+' the program sends with message 10 (WM_ENABLE) to five read-only boxes, does nothing here.
 Imports System.IO
 Imports System.Text
 

@@ -71,8 +71,9 @@ Public Class BatchPageTests
     <Fact>
     Public Sub ImportShowsTheDriveAndExportWritesTheEditedRow()
         Using drive As New Drive("1", "50=321"), app As New App(True)
+            app.Do(Sub() app.Main.btnbatch.Checked = True)
             Assert.Equal("The parameters were read.", Import(app))
-            Assert.True(app.Ask(Function() app.Main.btnExport.Enabled And app.Main.btnExclWrite.Enabled))
+            Assert.True(app.Ask(Function() app.Main.btnExport.Enabled And app.Main.btnExclWrite.Enabled And Not app.Main.btnbatch.Checked))
             Assert.Equal("50,Kp1,321,DEC,321,2,False", Rows(app).Split("|"c)(49))
             app.Main.EndInvoke(Edit(app, 49, "654"))
             app.Do(Sub() app.Main.btnExport.PerformClick())
@@ -82,6 +83,7 @@ Public Class BatchPageTests
         End Using
     End Sub
 
+    ''' <summary>A refused edit puts the old text back, and the next edit is read again.</summary>
     <Theory>
     <InlineData(1, False, "255", "255")>
     <InlineData(1, False, "256", Nothing)>
@@ -95,6 +97,8 @@ Public Class BatchPageTests
             If value Is Nothing Then Assert.Equal("The value is not valid.", App.Answer())
             app.Main.EndInvoke(typed)
             Assert.Equal(If(value, "7") & "/" & If(value Is Nothing, "7", text), app.Ask(Function() app.Main.ParaDataGrid.Rows(0).Cells("DATAVALUE").Tag.ToString & "/" & app.Main.ParaDataGrid.Rows(0).Cells("DATAVALUE").Value.ToString))
+            app.Main.EndInvoke(Edit(app, 0, "9"))
+            Assert.Equal("9", app.Ask(Function() app.Main.ParaDataGrid.Rows(0).Cells("DATAVALUE").Tag.ToString))
         End Using
     End Sub
 
@@ -117,6 +121,10 @@ Public Class BatchPageTests
             app.Until(Function() app.Main.ParaDataGrid.Rows.Count > 0)
             Assert.Equal(saved, Rows(app))
             Assert.True(app.Ask(Function() app.Main.btnExport.Enabled))
+            app.Main.BeginInvoke(New Action(Sub() app.Main.btnExclRead.PerformClick()))
+            App.Choose(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ParameterData.xlsx"))
+            Assert.Equal("The parameter settings could not be read.", App.Answer())
+            Assert.False(app.Ask(Function() app.Main.ParaDataGrid.Rows.Count > 0 Or app.Main.btnExport.Enabled Or app.Main.btnExclWrite.Enabled))
         End Using
         IO.File.Delete(file)
     End Sub
@@ -159,6 +167,23 @@ Public Class BatchPageTests
             Assert.False(CBool(Settings_Us.Default("AttID_050")))
         End Using
         Settings_Us.Default("AttID_050") = True
+        Settings_Us.Default.Save()
+        File.Delete(IniFile)
+    End Sub
+
+    <Fact>
+    Public Sub AnInspectionItemTurnedOffInTheGridIsHiddenAtTheNextStart()
+        Using app As New App(True)
+            Toggle(app, "VoltageCheck")
+            app.Until(Function() Not Settings_Us.Default.VoltageCheck)
+            Click(app, app.Main.btnBackup)
+            App.Answer(DialogResult.Yes)
+            App.Answer()
+        End Using
+        Using app As New App(True)
+            Assert.False(app.Ask(Function() app.Main.Check3(0).Visible))
+        End Using
+        Settings_Us.Default.VoltageCheck = True
         Settings_Us.Default.Save()
         File.Delete(IniFile)
     End Sub

@@ -4,10 +4,10 @@ Imports Xunit
 ''' <summary>The download of a parameter set of the shipped workbook (issue 9), and the rules of its dialogs.</summary>
 Public Class DownloadTests
 
-    ''' <summary>Opens SelectParaDlg from _Command9_4, picks a node (brand\type\series\model indexes) and a serial number, clicks OK (the click's end is returned).</summary>
-    Private Shared Function SelectSet(ByVal app As App, ByVal node As Integer(), ByVal serial As String, Optional ByRef dlg As SelectParaDlg = Nothing) As IAsyncResult
+    ''' <summary>Opens SelectParaDlg from _Command9_4 (shown: that click), picks a node (brand\type\series\model indexes) and a serial number, clicks OK (the click's end is returned).</summary>
+    Private Shared Function SelectSet(ByVal app As App, ByVal node As Integer(), ByVal serial As String, Optional ByRef dlg As SelectParaDlg = Nothing, Optional ByRef shown As IAsyncResult = Nothing) As IAsyncResult
         app.Do(Sub() app.Main.SSTab1.SelectedTab = app.Main._Tab_Parameters)
-        app.Main.BeginInvoke(New Action(Sub() app.Main._Command9_4.PerformClick()))
+        shown = app.Main.BeginInvoke(New Action(Sub() app.Main._Command9_4.PerformClick()))
         Dim found As SelectParaDlg = Nothing
         App.WaitFor(Function()
                         found = App.Find(Of SelectParaDlg)()
@@ -29,7 +29,7 @@ Public Class DownloadTests
     Public Sub TheChosenSetReachesTheDrive()
         Using drive As New Drive(), app As New App(True)
             app.Connect()
-            SelectSet(app, {0, 0, 1, 0}, "4321")
+            SelectSet(app, {0, 0, 1, 0}, "4321x") ' the letter is taken back as typed
             Dim progress As DlgSetParaMsg = Nothing
             App.WaitFor(Function()
                             progress = App.Find(Of DlgSetParaMsg)()
@@ -52,12 +52,13 @@ Public Class DownloadTests
     Public Sub SelectParaDlgStaysOpenOnAWrongChoice(ByVal depth As Integer, ByVal serial As String, ByVal message As String)
         Using app As New App(True)
             Dim dlg As SelectParaDlg = Nothing
-            Dim click As IAsyncResult = SelectSet(app, New Integer() {0, 0, 0, 0}.Take(depth + 1).ToArray(), serial, dlg)
+            Dim shown As IAsyncResult = Nothing
+            Dim click As IAsyncResult = SelectSet(app, New Integer() {0, 0, 0, 0}.Take(depth + 1).ToArray(), serial, dlg, shown)
             Assert.Equal(message, App.Answer())
             dlg.EndInvoke(click)
             Assert.True(CBool(dlg.Invoke(Function() dlg.Visible)))
             App.Act(dlg, Sub() dlg.Cancel_Button.PerformClick())
-            App.WaitFor(Function() dlg.IsDisposed)
+            app.Main.EndInvoke(shown)
         End Using
     End Sub
 

@@ -7,10 +7,12 @@ Public Class EnvironmentTests
 
     Private Shared ReadOnly IniFile As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Setting.ini")
 
+    ''' <summary>A user's Save leaves the administrator's parameter selection in the ini.</summary>
     <Fact>
     Public Sub SavedCommunicationSettingsAreAppliedAndReadByTheNextStart()
         Try
-            Using app As New App(True)
+            Using app As New App(False)
+                File.WriteAllText(IniFile, File.ReadAllText(IniFile).Replace("AttID_252=False", "AttID_252=True"))
                 app.Do(Sub()
                            app.Main.SSTab1.SelectedTab = app.Main._Tab_Environment
                            app.Main.cmbComPort.SelectedIndex = 1
@@ -19,6 +21,7 @@ Public Class EnvironmentTests
                            app.Main.btnDataSave.PerformClick()
                        End Sub)
                 Assert.Equal("2 19200,n,8,1 1", app.Ask(Function() app.Main.MSComm1.CommPort & " " & app.Main.MSComm1.Settings & " " & app.Main.Combo6.SelectedIndex))
+                Assert.Contains("AttID_252=True", File.ReadAllText(IniFile))
             End Using
             Using app As New App(True)
                 Assert.Equal("1 1 1 4 2", app.Ask(Function() String.Join(" ", app.Main.cmbComPort.SelectedIndex, app.Main.cmbBaudRate.SelectedIndex, app.Main.Combo6.SelectedIndex, app.Main.cmbApBaudRate.SelectedIndex, app.Main.MSComm1.CommPort)))
@@ -65,11 +68,13 @@ Public Class EnvironmentTests
             App.Choose(csv)
             App.Act(scope, Sub() scope.btnStart.PerformClick())
             App.WaitFor(Function() scope.Feedback.Count >= 3)
-            App.Act(scope, Sub()
-                               scope.btnStop.PerformClick()
-                               scope.btnEnd.PerformClick()
-                           End Sub)
+            App.Act(scope, Sub() scope.btnStop.PerformClick())
+            Threading.Thread.Sleep(1500)
             Assert.Equal(1234, scope.Feedback(0).PosData)
+            App.Act(scope, Sub() scope.btnStart.PerformClick())
+            App.WaitFor(Function() scope.Feedback.Count >= 1)
+            Assert.True(scope.Feedback(0).TimeData < 1000) ' timed from its own request, not from before the stop
+            App.Act(scope, Sub() scope.btnEnd.PerformClick())
             app.Until(Function() scope.IsDisposed)
         End Using
         Dim lines() As String = File.ReadAllLines(csv)

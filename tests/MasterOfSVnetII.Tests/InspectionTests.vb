@@ -49,7 +49,7 @@ Public Class InspectionTests
             Assert.StartsWith("検査終了", App.Answer(seconds:=60))
             Assert.Equal("OK", app.Ask(Function() app.Main.Label13(2).Text))
             Assert.Equal("NG", app.Ask(Function() app.Main.Label13(6).Text))
-            Assert.Equal("Inspection: NG", app.Ask(Function() app.Main.ToolStripStatusLabel1.Text))
+            Assert.Equal("NG", app.Ask(Function() app.Main.ToolStripStatusLabel1.Text))
             Assert.Equal("Start", app.Ask(Function() app.Main.Command8.Text))
             Assert.Contains("Minimum torque =200", File.ReadAllText(Path.Combine(drive.Folder, "a.rpt")))
         End Using
@@ -78,19 +78,24 @@ Public Class InspectionTests
         End Using
     End Sub
 
-    ''' <summary>A reading on a limit passes, one beyond it fails, and the overall verdict follows.</summary>
+    ''' <summary>A reading on a limit passes, one beyond it fails, and the overall verdict follows (Make report is no item of it).</summary>
     <Theory>
-    <InlineData(130, "OK")>
-    <InlineData(131, "NG")>
-    <InlineData(110, "OK")>
-    <InlineData(109, "NG")>
-    Public Sub ItemJudgementOnTheLimits(ByVal reading As Integer, ByVal verdict As String)
+    <InlineData(130, "OK", True)>
+    <InlineData(131, "NG", False)>
+    <InlineData(110, "OK", False)>
+    <InlineData(109, "NG", False)>
+    Public Sub ItemJudgementOnTheLimits(ByVal reading As Integer, ByVal verdict As String, ByVal report As Boolean)
         Using drive As New Drive("1", "163=" & reading), app As New App(True)
             LoadLimits(app, drive)
-            Run(app, 2)
-            App.Answer(seconds:=30)
+            Run(app, If(report, {2S, 7S}, {2S}))
+            If report Then
+                App.Answer(seconds:=30)
+                App.Answer(seconds:=30)
+                App.Choose("a.rpt")
+            End If
+            App.Answer(seconds:=60)
             Assert.Equal(verdict, app.Ask(Function() app.Main.Label13(2).Text))
-            Assert.Equal("Inspection: " & verdict, app.Ask(Function() app.Main.ToolStripStatusLabel1.Text))
+            Assert.Equal(verdict, app.Ask(Function() app.Main.ToolStripStatusLabel1.Text))
         End Using
     End Sub
 

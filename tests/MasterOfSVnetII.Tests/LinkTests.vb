@@ -31,12 +31,16 @@ Public Class LinkTests
         End Using
     End Sub
 
+    ''' <summary>A search while connected ends connected too.</summary>
     <Fact>
     Public Sub SearchFindsTheDrivesConnectsAndShowsTheirValues()
-        Using drive As New Drive("1,5"), app As New App(True)
+        Using drive As New Drive("1,5", "4=16777300" & vbLf & "3=105"), app As New App(True)
             Assert.Equal("2 drive(s) found.", app.Connect())
-            Assert.Equal("1234", app.Ask(Function() app.Main.LblNetData(3).Text))
+            Assert.Equal("16777300 1.05", app.Ask(Function() app.Main.LblNetData(3).Text & " " & app.Main.LblNetData(4).Text))
             app.Until(Function() app.Main.Text5(4).Text = "240" And app.Main.Text5(3).Text = "35")
+            Assert.Equal("Stop", app.Ask(Function() app.Main.Command1.Text))
+            app.Do(Sub() app.Main.LblNetData(3).Text = "")
+            Assert.Equal("2 drive(s) found.", app.Connect())
             Assert.Equal("Stop", app.Ask(Function() app.Main.Command1.Text))
         End Using
     End Sub

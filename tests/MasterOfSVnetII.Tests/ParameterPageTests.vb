@@ -31,6 +31,7 @@ Public Class ParameterPageTests
         Using drive As New Drive(), app As New App(True)
             app.Connect()
             ReadPage(app, 33)
+            Assert.Equal("DEC", app.Ask(Function() app.Main.chkTglNum0.Text))
             app.Do(Sub() app.Main.chkTglNum0.Checked = True)
             Assert.Equal("03E8", app.Ask(Function() app.Main.Text2(0).Text))
             app.Do(Sub() app.Main.Text2(0).Text = "FC18")

@@ -90,11 +90,14 @@ Public Class ProgramTests
         End Using
     End Sub
 
+    ''' <summary>END ends the run: the move after it is not made.</summary>
     <Fact>
     Public Sub RunMovesTheDriveAndEnds()
         Using drive As New Drive(), app As New App(False)
             ProgramPage(app)
             EditStep(app, 1, 1, Sub(d) MoveStep(d, "1000", "2000", "3000", "0"))
+            EditStep(app, 2, 3, Sub(d) d.Text3.Text = "0")
+            EditStep(app, 3, 1, Sub(d) MoveStep(d, "300", "2000", "3000", "0"))
             app.Do(Sub() app.Main.Command4.PerformClick())
             Assert.Equal("Stop", app.Ask(Function() app.Main.Command4.Text))
             Assert.Equal("The program has finished.", App.Answer(seconds:=30))
