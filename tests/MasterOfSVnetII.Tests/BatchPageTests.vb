@@ -171,8 +171,13 @@ Public Class BatchPageTests
         File.Delete(IniFile)
     End Sub
 
+    ''' <summary>In English the grid edits Settings_Us, whatever the Japanese store (My.Settings) holds.</summary>
     <Fact>
     Public Sub AnInspectionItemTurnedOffInTheGridIsHiddenAtTheNextStart()
+        Settings_Us.Default.VoltageCheck = True
+        Settings_Us.Default.Save()
+        Global.MasterOfSVnetII.My.MySettings.Default.VoltageCheck = True
+        Global.MasterOfSVnetII.My.MySettings.Default.Save()
         Using app As New App(True)
             Toggle(app, "VoltageCheck")
             app.Until(Function() Not Settings_Us.Default.VoltageCheck)
@@ -181,7 +186,8 @@ Public Class BatchPageTests
             App.Answer()
         End Using
         Using app As New App(True)
-            Assert.False(app.Ask(Function() app.Main.Check3(0).Visible))
+            app.Do(Sub() app.Main.SSTab1.SelectedTab = app.Main._Tab_Inspection)
+            Assert.Equal("False True", app.Ask(Function() app.Main.Check3(0).Visible & " " & app.Main.Check3(1).Visible))
         End Using
         Settings_Us.Default.VoltageCheck = True
         Settings_Us.Default.Save()
