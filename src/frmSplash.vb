@@ -7,7 +7,7 @@ Public Class frmSplash
         lblComment.Text = My.Resources.TITLECOMMENT & " " & My.Resources.FRM_COMMENT_X1 & vbCrLf & My.Resources.FRM_COMMENT_X2
     End Sub
 
-    ' Called from frmMain_Load on the main thread; the splash runs on its own thread.
+    ' Called from frmMain_Load; on Windows the splash runs on a thread of its own.
     Friend Sub SetMessage(ByVal msg As String)
         If (Me.IsDisposed = True _
             OrElse Me.IsHandleCreated = False) Then
