@@ -37,7 +37,6 @@ Public Class DlgSetParaMsg
             If intRefreshCheck <> gshtProgessCnt Then
                 PrBarMSG.Refresh()
                 PrBarMSG.Value = CInt(gshtProgessCnt)
-                PrBarMSG.PerformStep()
                 intRefreshCheck = gshtProgessCnt
 
             End If

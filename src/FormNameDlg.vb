@@ -86,7 +86,7 @@ Public Class FormNameDlg
         For i = 0 To gDataPara.Length - 1
             For j = 1 To gDataPara(i).ArrayData.GetLength(1)
                 'Check to see if the selection of the items are correct.
-                If (cmbDriveName.Text = gDataPara(i).ArrayData(4, j).ToString) And
+                If intAt = -1 And (cmbDriveName.Text = gDataPara(i).ArrayData(4, j).ToString) And
                     (strPName = gDataPara(i).ArrayData(1, j).ToString) And
                     (String.Concat(strVal) = gDataPara(i).ArrayData(2, j).ToString) Then
                     'If the array does not have the size for this data set,
@@ -113,8 +113,8 @@ Public Class FormNameDlg
                     Next n
                     'Remember the first matching data set.
                     If intAt = -1 Then intAt = i
-                    ' Only leaves the j loop, so a later matching set overwrites gArryDataProc
-                    ' while intAt keeps the first one.
+                    ' Only leaves the j loop; the intAt test above skips later matching sets, so
+                    ' gArryDataProc and gArryAttID both come from the first one.
                     Exit For
                 End If
             Next j

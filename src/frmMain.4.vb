@@ -27,7 +27,7 @@ Partial Friend Class frmMain
 
         Const MacStart As Integer = 18
         Dim mIniComPort As Integer
-        Dim mIniBaudRate As Byte
+        Dim mIniBaudRate As Integer
 
         Dim mboolInitial As Boolean
         Dim mUserModeControl As String
@@ -227,7 +227,7 @@ Partial Friend Class frmMain
         End Try
 
 
-        mParaPath = mMyPath
+        mParaPath = mMyPath & My.Resources.Resources.PARASHEET
 
         If System.IO.File.Exists(mIniFileName) Then             'file exists
 

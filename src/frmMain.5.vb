@@ -58,7 +58,6 @@ Partial Friend Class frmMain
 		' The offset is 1000 twips from the main form's top-left corner, converted back to pixels.
 		frmProg.Top = VB6.TwipsToPixelsY(VB6.PixelsToTwipsY(Me.Top) + 1000)
 		frmProg.Left = VB6.TwipsToPixelsX(VB6.PixelsToTwipsX(Me.Left) + 1000)
-		frmProg.ShowDialog()
 		
 		' Commands 0 and 3 disable all three frames; any other value leaves them unchanged.
 		Select Case Prg_Cmd(StepNumber)
@@ -79,6 +78,7 @@ Partial Friend Class frmMain
 				frmProg.Frame4.Enabled = False
 				frmProg.Frame5.Enabled = False
 		End Select
+		frmProg.ShowDialog()
 	End Sub
 	
 	Private Sub Timer1_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Disposed

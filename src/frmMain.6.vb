@@ -269,6 +269,8 @@ Partial Friend Class frmMain
                 ComState = 0
                 TxFlag = 0
                 RxFlag = 0
+                ' A report left open by 205/206 is closed with what it holds.
+                FileClose(1)
 
                 'INITIAL DISPLAY DISABLE
                 subInitDisplayDisable(False)
@@ -480,20 +482,25 @@ Partial Friend Class frmMain
                     CD2Save.FileName = CD2Open.FileName
                     If CD2Save.FileName <> "" Then
                         FileOpen(1, CD2Open.FileName, OpenMode.Input)
-                        For i = 1 To 20
-                            ' Nine fields per step for 20 steps, read in the same order
-                            ' WriteLine at 435 writes them. Changing either order breaks files
-                            ' written by the other.
-                            Input(1, Prg_Cmd(i))
-                            Input(1, Prg_Distance(i))
-                            Input(1, Prg_Direction(i))
-                            Input(1, Prg_Velocity(i))
-                            Input(1, Prg_Accel(i))
-                            Input(1, Prg_Stop(i))
-                            Input(1, Prg_RefDir(i))
-                            Input(1, Prg_Return(i))
-                            Input(1, Prg_Repeat(i))
-                        Next i
+                        Try
+                            For i = 1 To 20
+                                ' Nine fields per step for 20 steps, read in the same order
+                                ' WriteLine at 435 writes them. Changing either order breaks files
+                                ' written by the other.
+                                Input(1, Prg_Cmd(i))
+                                Input(1, Prg_Distance(i))
+                                Input(1, Prg_Direction(i))
+                                Input(1, Prg_Velocity(i))
+                                Input(1, Prg_Accel(i))
+                                Input(1, Prg_Stop(i))
+                                Input(1, Prg_RefDir(i))
+                                Input(1, Prg_Return(i))
+                                Input(1, Prg_Repeat(i))
+                            Next i
+                        Catch
+                            ' A short or unreadable file keeps the steps read before the failure.
+                            MsgBox(My.Resources.FRM_MAIN_MSG38, MsgBoxStyle.Exclamation)
+                        End Try
                         ' Makes the next tick redraw the program list.
                         AccesFlag = 1
 
@@ -732,9 +739,12 @@ Partial Friend Class frmMain
                     End If
 
                     ' These flags are cleared after every matching reply so the next state can
-                    ' build its own request.
-                    TxFlag = 0
-                    RtxRepeat = 0
+                    ' build its own request; a reply that echoes another request leaves the
+                    ' resend and its count set above.
+                    If TxFlag = 2 Then
+                        TxFlag = 0
+                        RtxRepeat = 0
+                    End If
                     RxFlag = 0
                 End If
 
@@ -2804,7 +2814,7 @@ Partial Friend Class frmMain
                             TxMessageID2 = 5
                             TxData(1) = 1
                             TxData(2) = 40
-                            TxDataLength = 3
+                            TxDataLength = 2
                             TxFlag = 1
                         End If
 

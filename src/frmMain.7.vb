@@ -171,7 +171,6 @@ Partial Friend Class frmMain
 	Private Sub Send_COM()
 		Dim TmpData As Byte
 		Dim IOCommand1 As Byte
-		Dim RtnComState As Object
 		
 		' ServoCommand is split into high and low nibbles. For example, &H5A is sent as 5 and 10.
 		TmpData = ServoCommand And 15

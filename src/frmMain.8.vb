@@ -75,6 +75,8 @@ Partial Class frmMain
                             hexValue = Int64.Parse(strValue, NumberStyles.HexNumber)
                     End Select
                 End If
+                ' A 6-byte row holds 48 bits, so a larger value is refused as an overflow.
+                If intRowLen = 6 And Math.Abs(hexValue) > &HFFFFFFFFFFFFL Then Throw New OverflowException()
                 Modify = True
                 ' 前の文字の値を別の文字でセットする
                 ParaDataGrid.Rows(e.RowIndex).Cells("DATAVALUE").Tag = hexValue                 ' 16進数にセットする

@@ -1,6 +1,6 @@
 Public Class frmProg
 
-    ' Same frame states as frmMain.Label3_Click sets after the dialog closes.
+    ' Same frame states as frmMain.Label3_Click sets before the dialog opens.
     Private Sub Option1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _Option1_0.CheckedChanged, _Option1_1.CheckedChanged, _Option1_2.CheckedChanged, _Option1_3.CheckedChanged
         If Not eventSender.Checked Then Exit Sub
         Select Case Option1.GetIndex(eventSender)

@@ -289,6 +289,9 @@ Public Class frmoscillo
 
         ' Every paint redraws the whole list starting from the left edge.
         point_X = 0
+        pen_p.Dispose()
+        pen_t.Dispose()
+        pen_tl.Dispose()
 
     End Sub
 
@@ -327,8 +330,10 @@ Public Class frmoscillo
 
     Private Sub btnCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCopy.Click
 
-        ' Alt+PrintScreen copies the active window to the clipboard.
-        SendKeys.SendWait("%{PRTSC}")
+        ' Copies the window as it shows on the screen to the clipboard.
+        Dim bmp As New Bitmap(Me.Width, Me.Height)
+        Graphics.FromImage(bmp).CopyFromScreen(Me.Location, Point.Empty, Me.Size)
+        Clipboard.SetImage(bmp)
         MsgBox("グラフをハードコピーしました。", MsgBoxStyle.Information)
 
     End Sub
@@ -342,7 +347,8 @@ Public Class frmoscillo
 
         If CSVSaveDlg.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' False overwrites any existing file. The header columns match the order written in
-            ' oshiroDataset.
+            ' oshiroDataset. The previous file is closed first, which flushes its lines.
+            If IsFileset = True Then csvsw.Close()
             csvsw = New StreamWriter(CSVSaveDlg.FileName, False)
             csvsw.WriteLine("Actual Position[Pulse],Actual Velocity[rpm],Actual Current[0.01A],Time Interval")
             IsFileset = True

@@ -80,4 +80,22 @@ Public Class DownloadTests
         End Using
     End Sub
 
+    ''' <summary>Two tables hold the chosen drive and motor: the values are taken from the first, as the IDs are.</summary>
+    <Fact>
+    Public Sub FormNameDlgTakesValuesAndIdsFromOneTable()
+        Using app As New App(True)
+            Dim copy As Paramters = gDataPara(0)
+            copy.ArrayData = CType(copy.ArrayData.Clone(), Object(,))
+            copy.ArrayData(5, 1) = 999
+            gDataPara = gDataPara.Concat({copy}).ToArray()
+            Dim dlg As New FormNameDlg
+            Dim shown As IAsyncResult = app.Main.BeginInvoke(New Action(Sub() dlg.ShowDialog()))
+            App.WaitFor(Function() dlg.IsHandleCreated AndAlso dlg.InvokeRequired)
+            App.Act(dlg, Sub() dlg.cmbMotorName.SelectedItem = "0050")
+            App.Act(dlg, Sub() dlg.OK_Button.PerformClick())
+            app.Main.EndInvoke(shown)
+            Assert.Equal(CInt(gDataPara(0).ArrayData(5, 1)), CInt(gArryDataProc(5)))
+        End Using
+    End Sub
+
 End Class

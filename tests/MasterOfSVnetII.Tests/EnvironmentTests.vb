@@ -65,6 +65,9 @@ Public Class EnvironmentTests
                         End Function)
             Assert.Equal("20480 1000 2.5 20", app.Ask(Function() String.Join(" ", scope.cmbPos.Text, scope.cmbVel.Text, scope.cmbTql.Text, scope.cmbTime.Text)))
             scope.BeginInvoke(New Action(Sub() scope.btnWrite.PerformClick()))
+            App.Choose(csv & ".old")
+            App.WaitFor(Function() File.Exists(csv & ".old"))
+            scope.BeginInvoke(New Action(Sub() scope.btnWrite.PerformClick()))
             App.Choose(csv)
             App.Act(scope, Sub() scope.btnStart.PerformClick())
             App.WaitFor(Function() scope.Feedback.Count >= 3)
@@ -74,11 +77,16 @@ Public Class EnvironmentTests
             App.Act(scope, Sub() scope.btnStart.PerformClick())
             App.WaitFor(Function() scope.Feedback.Count >= 1)
             Assert.True(scope.Feedback(0).TimeData < 1000) ' timed from its own request, not from before the stop
+            scope.BeginInvoke(New Action(Sub() scope.btnCopy.PerformClick()))
+            App.Answer()
+            Assert.True(CBool(scope.Invoke(Function() Clipboard.ContainsImage())))
             App.Act(scope, Sub() scope.btnEnd.PerformClick())
             app.Until(Function() scope.IsDisposed)
         End Using
         Dim lines() As String = File.ReadAllLines(csv)
         File.Delete(csv)
+        Assert.StartsWith("Actual Position", File.ReadAllText(csv & ".old")) ' the file left for another is closed
+        File.Delete(csv & ".old")
         Assert.True(lines.Length >= 4)
         Assert.StartsWith("1234,0,0,", lines(1))
     End Sub

@@ -71,6 +71,19 @@ Public Class ProgramTests
         End Using
     End Sub
 
+    ''' <summary>A step opens with its own command's frames, also after another kind was picked and cancelled.</summary>
+    <Fact>
+    Public Sub AStepOpensWithItsOwnFrames()
+        Using app As New App(False)
+            EditStep(app, 2, 2, Sub(d) d.Text2(0).Text = "1")
+            EditStep(app, 1, 1, Sub(d) d.Text1(0).Text = "10")
+            EditStep(app, 1, 2, Sub(d) d.Text1(0).Text = "10", ok:=False)
+            Dim enabled As String = Nothing
+            EditStep(app, 2, 2, Sub(d) enabled = If(d.Frame3.Enabled, "3", "") & If(d.Frame4.Enabled, "4", "") & If(d.Frame5.Enabled, "5", ""), ok:=False)
+            Assert.Equal("45", enabled)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub StoredProgramReachesTheDrive()
         Using drive As New Drive(), app As New App(False)
@@ -133,6 +146,10 @@ Public Class ProgramTests
             EditStep(app, 1, 3, Sub(d) d.Text3.Text = "0")
             EditStep(app, 2, 0, Sub(d) d.Text3.Text = "0")
             app.Until(Function() app.Main.Prog(1).Text = "END" And app.Main.Prog(2).Text = "")
+            File.WriteAllLines(Path.Combine(drive.Folder, "b.prg"), File.ReadAllLines(Path.Combine(drive.Folder, "a.prg")).Take(1))
+            app.Do(Sub() app.Main.Command5.PerformClick())
+            App.Choose("b.prg")
+            Assert.Equal("The file could not be read.", App.Answer())
             app.Do(Sub() app.Main.Command5.PerformClick())
             App.Choose("a.prg")
             app.Until(Function() app.Main.Prog(1).Text = "Move +1000, S" And app.Main.Prog(2).Text = "Repeat from2, 3")
