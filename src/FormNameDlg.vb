@@ -112,7 +112,7 @@ Public Class FormNameDlg
                         End Try
                     Next n
                     'Remember the first matching data set.
-                    If intAt = -1 Then intAt = i
+                    intAt = i
                     ' Only leaves the j loop; the intAt test above skips later matching sets, so
                     ' gArryDataProc and gArryAttID both come from the first one.
                     Exit For

@@ -30,6 +30,11 @@ Public Class ProgramTests
         dlg.Text3.Text = dwell
     End Sub
 
+    ''' <summary>The enabled frames of frmProg: 3 move, 4 repeat, 5 dwell.</summary>
+    Private Shared Function EnabledFrames(ByVal dlg As frmProg) As String
+        Return If(dlg.Frame3.Enabled, "3", "") & If(dlg.Frame4.Enabled, "4", "") & If(dlg.Frame5.Enabled, "5", "")
+    End Function
+
     Private Shared Sub ProgramPage(ByVal app As App)
         app.Connect()
         app.Do(Sub() app.Main.SSTab1.SelectedTab = app.Main._Tab_Program)
@@ -57,7 +62,7 @@ Public Class ProgramTests
         Using app As New App(False)
             Dim enabled As String = Nothing
             EditStep(app, 2, kind, Sub(d)
-                                       enabled = If(d.Frame3.Enabled, "3", "") & If(d.Frame4.Enabled, "4", "") & If(d.Frame5.Enabled, "5", "")
+                                       enabled = EnabledFrames(d)
                                        d.Option2(1).PerformClick()
                                        d.Text1(0).Text = "250"
                                        d.Text3.Text = "100"
@@ -79,7 +84,7 @@ Public Class ProgramTests
             EditStep(app, 1, 1, Sub(d) d.Text1(0).Text = "10")
             EditStep(app, 1, 2, Sub(d) d.Text1(0).Text = "10", ok:=False)
             Dim enabled As String = Nothing
-            EditStep(app, 2, 2, Sub(d) enabled = If(d.Frame3.Enabled, "3", "") & If(d.Frame4.Enabled, "4", "") & If(d.Frame5.Enabled, "5", ""), ok:=False)
+            EditStep(app, 2, 2, Sub(d) enabled = EnabledFrames(d), ok:=False)
             Assert.Equal("45", enabled)
         End Using
     End Sub
