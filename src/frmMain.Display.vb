@@ -88,7 +88,7 @@ Partial Friend Class frmMain
         MSComm1.Settings = cmbApBaudRate.Text & ",n,8,1"
     End Sub
 
-    ''' <summary>Joins the input checks of frmMain.7.vb to the numeric boxes.</summary>
+    ''' <summary>Joins the input checks of frmMain.Procedures.vb to the numeric boxes.</summary>
     Private Sub subAddEventHandler()
         Dim i As Short
         Dim boxes As New List(Of System.Windows.Forms.TextBox)
