@@ -14,7 +14,7 @@ Public Class DlgSetParaMsg
         ' Example: if UBound(gArryAttID) is 50, Maximum is 50 - 1 + 8 = 57.
         PrBarMSG.Maximum = UBound(gArryAttID) - 1 + bytParaInitProcCnt
         btnInitOK.Enabled = False
-        gshtProgessCnt = 0
+        gshtProgressCnt = 0
         intRefreshCheck = 0
         '最初の二つのデータは現在値や測定値のため飛ばす
         gshtArrIDCount = 2
@@ -31,13 +31,13 @@ Public Class DlgSetParaMsg
     End Sub
     Private Sub TimerProgBar_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerProgBar.Tick
         '進行度バーの更新
-        If gshtProgessCnt < PrBarMSG.Maximum Then
+        If gshtProgressCnt < PrBarMSG.Maximum Then
             ' Redraw only when the count has changed since the last tick, so an unchanged count
             ' causes no repaint.
-            If intRefreshCheck <> gshtProgessCnt Then
+            If intRefreshCheck <> gshtProgressCnt Then
                 PrBarMSG.Refresh()
-                PrBarMSG.Value = CInt(gshtProgessCnt)
-                intRefreshCheck = gshtProgessCnt
+                PrBarMSG.Value = CInt(gshtProgressCnt)
+                intRefreshCheck = gshtProgressCnt
 
             End If
         Else

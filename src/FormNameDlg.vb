@@ -60,7 +60,7 @@ Public Class FormNameDlg
 
         ' Restores the previous choices; the lists are sorted, so these are positions in sorted
         ' order and must be below the item count.
-        cmbDriveName.SelectedIndex = gintProductNmae
+        cmbDriveName.SelectedIndex = gintProductName
         cmbDriveNType.SelectedIndex = gintDriveNType
         cmbDriveEType.SelectedIndex = gintDriveEType
         cmbMotorName.SelectedIndex = gintMotorName
@@ -124,7 +124,7 @@ Public Class FormNameDlg
             ' Slot 1 was cleared above, so a value here means a match was copied.
             If Not IsNothing(gArryDataProc(1)) Then
                 'Set the page selections.
-                gintProductNmae = cmbDriveName.SelectedIndex
+                gintProductName = cmbDriveName.SelectedIndex
                 gintDriveNType = cmbDriveNType.SelectedIndex
                 gintDriveEType = cmbDriveEType.SelectedIndex
                 gintMotorName = cmbMotorName.SelectedIndex

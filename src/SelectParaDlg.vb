@@ -9,7 +9,7 @@ Public Class SelectParaDlg
     Private Sub SelectParaDlg_Load(ByVal sender As System.Object, _
                                    ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Dim tnodeSlelctNode As New TreeNode '見つかった接点がセットされる
+        Dim tnodeSelectNode As New TreeNode '見つかった接点がセットされる
 
         Dim inti As Integer
         Dim intj As Integer
@@ -34,7 +34,7 @@ Public Class SelectParaDlg
 
         If IsNothing(TrvPara.SelectedNode) Then
             '　ドライブの初期化
-            gstrSlelctDriveType = ""
+            gstrSelectDriveType = ""
             gstrSelectMotorType = ""
 
             lblSelectType.Text = Space(62)
@@ -45,9 +45,9 @@ Public Class SelectParaDlg
             ' There is one slot per parameter data set, so the number of distinct brands across
             ' all records must not exceed gDataPara.Length. Unused slots stay Nothing, which ends
             ' the brand loop further down.
-            Dim strParaBrandBodyNmae(gDataPara.Length - 1) As String
-            Dim tnodeGlanch(gDataPara.Length - 1) As TreeNode
-            Dim strParaBrandNmae(,) As String
+            Dim strParaBrandBodyName(gDataPara.Length - 1) As String
+            Dim tnodeBranch(gDataPara.Length - 1) As TreeNode
+            Dim strParaBrandName(,) As String
             Dim tnodeBrand(,) As TreeNode
             Dim tnodeBodys() As TreeNode
 
@@ -63,7 +63,7 @@ Public Class SelectParaDlg
 
             ' The second bound is the largest ArryID.Length, which caps the distinct series names
             ' kept per data set.
-            ReDim strParaBrandNmae(gDataPara.Length - 1, intColsCount)
+            ReDim strParaBrandName(gDataPara.Length - 1, intColsCount)
             ReDim tnodeBrand(gDataPara.Length - 1, intColsCount)
 
             '総パラメータデータの配列数を取得
@@ -86,21 +86,21 @@ Public Class SelectParaDlg
                     strBrandName = ("TA" & gDataPara(inti).ArrayData(4, intj)).ToString
                     '各行:ブランド配列に作成した名称がなかったら追加
                     blnBrandCountFlg = True
-                    For introws = 0 To strParaBrandBodyNmae.GetLength(0) - 1
-                        If strParaBrandBodyNmae(introws) = strBrandName Then
+                    For introws = 0 To strParaBrandBodyName.GetLength(0) - 1
+                        If strParaBrandBodyName(introws) = strBrandName Then
                             blnBrandCountFlg = False
                             Exit For
                         End If
                     Next
 
                     If blnBrandCountFlg Then
-                        strParaBrandBodyNmae(intBrandCount) = strBrandName
+                        strParaBrandBodyName(intBrandCount) = strBrandName
                         intBrandCount = intBrandCount + 1
                     End If
                 Next
             Next
 
-            ' The series counter restarts for each data set, so each row of strParaBrandNmae is
+            ' The series counter restarts for each data set, so each row of strParaBrandName is
             ' filled from index 0.
             intBrandCount = 0
             For inti = 0 To gDataPara.Length - 1
@@ -110,43 +110,43 @@ Public Class SelectParaDlg
 
                     '各行:配列に作成した名称がなかったら追加
                     blnBodyCountFlg = True
-                    For introws = 0 To strParaBrandNmae.GetLength(1) - 1
-                        If strParaBrandNmae(inti, introws) = strBrandName Then
+                    For introws = 0 To strParaBrandName.GetLength(1) - 1
+                        If strParaBrandName(inti, introws) = strBrandName Then
                             blnBodyCountFlg = False
                             Exit For
                         End If
                     Next
 
                     If blnBodyCountFlg Then
-                        strParaBrandNmae(inti, intBrandCount) = strBrandName
+                        strParaBrandName(inti, intBrandCount) = strBrandName
                         intBrandCount = intBrandCount + 1
                     End If
                 Next
                 intBrandCount = 0
             Next
 
-            For inti = 0 To strParaBrandBodyNmae.GetLength(0) - 1
+            For inti = 0 To strParaBrandBodyName.GetLength(0) - 1
                 '空白に成ったら終了
-                If IsNothing(strParaBrandBodyNmae(inti)) Then
+                If IsNothing(strParaBrandBodyName(inti)) Then
                     Exit For
                 End If
 
-                strBrandName = strParaBrandBodyNmae(inti).ToString
+                strBrandName = strParaBrandBodyName(inti).ToString
                 strBrandDisplayName = CStr(StrConv(strBrandName, vbWide))
                 '種類を新たに追加
                 TrvPara.Nodes.Add(strBrandDisplayName)
                 ' intNodeCount rises once per added brand, so it indexes the root node just added.
-                tnodeSlelctNode = TrvPara.Nodes.Item(intNodeCount)
+                tnodeSelectNode = TrvPara.Nodes.Item(intNodeCount)
 
                 '各パラメータデータをチェック
                 For intj = 0 To gDataPara.Length - 1
-                    For intk = 0 To strParaBrandNmae.GetLength(1) - 1
+                    For intk = 0 To strParaBrandName.GetLength(1) - 1
                         ' Series nodes are recreated for every brand, because a TreeNode can
                         ' belong to only one parent.
-                        If Not IsNothing(strParaBrandNmae(intj, intk)) Then
+                        If Not IsNothing(strParaBrandName(intj, intk)) Then
                             '下にブランド名のノードを作成
                             tnodeBrand(intj, intk) = _
-                            New TreeNode(StrConv(strParaBrandNmae(intj, intk), vbWide))
+                            New TreeNode(StrConv(strParaBrandName(intj, intk), vbWide))
                         End If
                     Next
 
@@ -177,10 +177,10 @@ Public Class SelectParaDlg
                                 Next
 
                                 '　モーター情報を取得
-                                For intl = 0 To strParaBrandNmae.GetLength(1) - 1
+                                For intl = 0 To strParaBrandName.GetLength(1) - 1
                                     strBrandBodyCheckName = CStr(gDataPara(intj).ArrayData(1, intk).ToString.Substring(0, 3))
                                     'モーター名称が一致している場合、そこへ接点に付け足す
-                                    If strBrandBodyCheckName = strParaBrandNmae(intj, intl) Then
+                                    If strBrandBodyCheckName = strParaBrandName(intj, intl) Then
                                         tnodeBrand(intj, intl).Nodes.Add(tnodeBodys(intk))
                                     End If
 
@@ -196,16 +196,16 @@ Public Class SelectParaDlg
                         strDriveTypeName = strDriveTypeName.Trim
 
                         '　スッレドの追加
-                        tnodeGlanch(intj) = New TreeNode(strDriveTypeName)
+                        tnodeBranch(intj) = New TreeNode(strDriveTypeName)
 
                         '　タイプでブーランチを作成する
-                        For intl = 0 To strParaBrandNmae.GetLength(1) - 1
+                        For intl = 0 To strParaBrandName.GetLength(1) - 1
                             If Not IsNothing(tnodeBrand(intj, intl)) Then
-                                tnodeGlanch(intj).Nodes.Add(tnodeBrand(intj, intl))
+                                tnodeBranch(intj).Nodes.Add(tnodeBrand(intj, intl))
                             End If
                         Next
                         'TrvParaにパラメータ型と機種ノードの追加
-                        tnodeSlelctNode.Nodes.Add(tnodeGlanch(intj))
+                        tnodeSelectNode.Nodes.Add(tnodeBranch(intj))
                     End If
                 Next
                 intNodeCount = intNodeCount + 1
@@ -230,23 +230,23 @@ Public Class SelectParaDlg
         Dim mystrBrand As Array
         Dim tndeNode As New TreeNode '見つかった接点がセットされる
 
-        Dim strselcttree As String
+        Dim strSelectTree As String
         Dim strstrBrand As String
 
         If IsNothing(TrvPara.SelectedNode) Then
             MsgBox(My.Resources.FRM_SLTPARA_ERR01, MsgBoxStyle.Exclamation)
         Else
-            Dim strSelectBodyt As String
+            Dim strSelectBody As String
             tndeNode = TrvPara.SelectedNode
             ' Texts were widened when the tree was built; narrowing restores half-width "/" and
             ' ":" so the splits below can find them.
-            strSelectBodyt = _
+            strSelectBody = _
                 CStr(StrConv(tndeNode.Text, vbNarrow)) '全角を半角に変換
 
             'ブランド名を分解
-            If strSelectBodyt.IndexOf("/", 0) >= 0 Then
+            If strSelectBody.IndexOf("/", 0) >= 0 Then
 
-                mystrArray = strSelectBodyt.Split("/")
+                mystrArray = strSelectBody.Split("/")
                 gstrSelectMotorType = mystrArray(1)
             Else
                 MsgBox(My.Resources.FRM_SLTPARA_ERR02, MsgBoxStyle.Exclamation)
@@ -259,14 +259,14 @@ Public Class SelectParaDlg
             strstrBrand = mystrArray(0).ToString
             ' Only the part before ":" is the drive type; with no colon the whole text is used.
             mystrBrand = strstrBrand.Split(":")
-            gstrSlelctDriveType = mystrBrand(0)
+            gstrSelectDriveType = mystrBrand(0)
 
             ' The tree is brand > drive type > series > model, so three Parent steps from a model
             ' node reach the brand root, whose narrowed text prefixes the driver name.
-            strselcttree = StrConv(tndeNode.Parent.Parent.Parent.Text, vbNarrow)
+            strSelectTree = StrConv(tndeNode.Parent.Parent.Parent.Text, vbNarrow)
 
             'ブランド名を合体
-            gstrDriverName = strselcttree & mystrBrand(0)
+            gstrDriverName = strSelectTree & mystrBrand(0)
 
             ' 32767 is the largest Short value, the type the serial number is stored in.
             If Val(txtSerialNo.Text) <= 32767 Then

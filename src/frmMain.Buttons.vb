@@ -24,11 +24,11 @@ Partial Friend Class frmMain
     Private Sub btnUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdate.Click
         Dim i As Integer
         Dim strCode As String
-        LstAlram.Items.Clear()
+        LstAlarm.Items.Clear()
         For i = 0 To mArryFeedBackData.GetLength(0) - 1
             If mArryFeedBackData(i) >= 23 And mArryFeedBackData(i) <= 26 And gstrAlarm(i) <> "" Then
                 strCode = Microsoft.VisualBasic.Right(gstrAlarm(i), 2)
-                LstAlram.Items.Add(New ListViewItem(New String() {(i + 1).ToString, gstrAlarm(i), _
+                LstAlarm.Items.Add(New ListViewItem(New String() {(i + 1).ToString, gstrAlarm(i), _
                     My.Resources.ResourceManager.GetString("FRM_MAIN_ALM" & strCode)}))
             End If
         Next
@@ -151,7 +151,7 @@ Partial Friend Class frmMain
         Dim i, j, n As Integer
         For i = 0 To gDataPara.Length - 1
             For j = 1 To gDataPara(i).ArrayData.GetLength(1)
-                If gDataPara(i).ArrayData(1, j).ToString = gstrSlelctDriveType And gDataPara(i).ArrayData(2, j).ToString = gstrSelectMotorType Then
+                If gDataPara(i).ArrayData(1, j).ToString = gstrSelectDriveType And gDataPara(i).ArrayData(2, j).ToString = gstrSelectMotorType Then
                     ReDim gArryDataProc(gDataPara(i).ArryID.Length + 2)
                     For n = 1 To gDataPara(i).ArrayData.GetLength(0)
                         gArryDataProc(n) = If(n > 2, CInt(gDataPara(i).ArrayData(n, j)), gDataPara(i).ArrayData(n, j).ToString)

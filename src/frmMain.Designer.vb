@@ -212,9 +212,9 @@ Partial Class frmMain
 		'SSTab1 and its pages
 		Me.SSTab1 = New TabControl : put(SSTab1, Me, "SSTab1", "", 4, 260, 992, 434)
 		Me._Tab_Basic = New TabPage : Me._Tab_Program = New TabPage : Me._Tab_Parameters = New TabPage : Me._Tab_Inspection = New TabPage
-		Me._Tab_Environment = New TabPage : Me._Tab_Alarm = New TabPage : Me._Tab_Help = New TabPage : Me._Tab_PatameterBatch = New TabPage
-		Dim pages() As TabPage = {_Tab_Basic, _Tab_Program, _Tab_Parameters, _Tab_Inspection, _Tab_Environment, _Tab_Alarm, _Tab_Help, _Tab_PatameterBatch}
-		Dim pageNames() As String = {"_Tab_Basic", "_Tab_Program", "_Tab_Parameters", "_Tab_Inspection", "_Tab_Environment", "_Tab_Alarm", "_Tab_Help", "_Tab_PatameterBatch"}
+		Me._Tab_Environment = New TabPage : Me._Tab_Alarm = New TabPage : Me._Tab_Help = New TabPage : Me._Tab_ParameterBatch = New TabPage
+		Dim pages() As TabPage = {_Tab_Basic, _Tab_Program, _Tab_Parameters, _Tab_Inspection, _Tab_Environment, _Tab_Alarm, _Tab_Help, _Tab_ParameterBatch}
+		Dim pageNames() As String = {"_Tab_Basic", "_Tab_Program", "_Tab_Parameters", "_Tab_Inspection", "_Tab_Environment", "_Tab_Alarm", "_Tab_Help", "_Tab_ParameterBatch"}
 		Dim pageText() As String = {"Basic", "Program", "Parameters", "Inspection", "Environment", "Alarm", "Help", "Parameter Batch"}
 		For i = 0 To 7
 			pages(i).Name = pageNames(i)
@@ -487,8 +487,8 @@ Partial Class frmMain
 
 		'Alarm page
 		Me.GroupBox1 = New GroupBox : put(GroupBox1, _Tab_Alarm, "GroupBox1", "Alarm history", 6, 6, 600, 390)
-		Me.LstAlram = New ListView : put(LstAlram, GroupBox1, "LstAlram", "", 10, 20, 580, 320)
-		Me.LstAlram.FullRowSelect = True
+		Me.LstAlarm = New ListView : put(LstAlarm, GroupBox1, "LstAlarm", "", 10, 20, 580, 320)
+		Me.LstAlarm.FullRowSelect = True
 		Me.btnUpdate = New Button : put(btnUpdate, GroupBox1, "btnUpdate", "Update", 10, 350, 100, 28)
 
 		'Help page
@@ -497,7 +497,7 @@ Partial Class frmMain
 		Me.Button1 = New Button : put(Button1, GroupBox3, "Button1", "Manual", 10, 54, 100, 28)
 
 		'Parameter batch page
-		Me.pnlSelect = New Panel : put(pnlSelect, _Tab_PatameterBatch, "pnlSelect", "", 6, 6, 970, 38)
+		Me.pnlSelect = New Panel : put(pnlSelect, _Tab_ParameterBatch, "pnlSelect", "", 6, 6, 970, 38)
 		Me.btnImport = New Button : put(btnImport, pnlSelect, "btnImport", "Read drive", 4, 5, 110, 28)
 		Me.btnExport = New Button : put(btnExport, pnlSelect, "btnExport", "Write drive", 120, 5, 110, 28)
 		Me.btnExclRead = New Button : put(btnExclRead, pnlSelect, "btnExclRead", "Open file...", 250, 5, 110, 28)
@@ -507,7 +507,7 @@ Partial Class frmMain
 		Me.btnbatch.TextAlign = ContentAlignment.MiddleCenter
 		Me.btnExport.Enabled = False
 		Me.btnExclWrite.Enabled = False
-		Me.ParaDataGrid = New DataGridView : put(ParaDataGrid, _Tab_PatameterBatch, "ParaDataGrid", "", 6, 48, 970, 352)
+		Me.ParaDataGrid = New DataGridView : put(ParaDataGrid, _Tab_ParameterBatch, "ParaDataGrid", "", 6, 48, 970, 352)
 		Me.DataID = New DataGridViewTextBoxColumn With {.Name = "DataID", .HeaderText = "ID", .Width = 60, .ReadOnly = True}
 		Me.ParameterName = New DataGridViewTextBoxColumn With {.Name = "ParameterName", .HeaderText = "Parameter", .Width = 260, .ReadOnly = True}
 		Me.DATAVALUE = New DataGridViewTextBoxColumn With {.Name = "DATAVALUE", .HeaderText = "Value", .Width = 150}

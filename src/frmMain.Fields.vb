@@ -158,5 +158,5 @@ Partial Friend Class frmMain
     ''' Field initializers run inside New before InitializeComponent, so one frmoscillo is created
     ''' with each frmMain, before any of its controls exist.
     ''' </summary>
-    Dim ocillofm As frmoscillo = New frmoscillo()
+    Dim oscillofm As frmoscillo = New frmoscillo()
 End Class

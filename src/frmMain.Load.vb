@@ -413,10 +413,10 @@ Partial Friend Class frmMain
         End If
 
 
-        LstAlram.View = View.Details
-        LstAlram.Columns.Add(My.Resources.Resources.FRM_ALARM_01, 70, HorizontalAlignment.Center)
-        LstAlram.Columns.Add(My.Resources.Resources.FRM_ALARM_02, 100, HorizontalAlignment.Center)
-        LstAlram.Columns.Add(My.Resources.Resources.FRM_ALARM_03, 340, HorizontalAlignment.Center)
+        LstAlarm.View = View.Details
+        LstAlarm.Columns.Add(My.Resources.Resources.FRM_ALARM_01, 70, HorizontalAlignment.Center)
+        LstAlarm.Columns.Add(My.Resources.Resources.FRM_ALARM_02, 100, HorizontalAlignment.Center)
+        LstAlarm.Columns.Add(My.Resources.Resources.FRM_ALARM_03, 340, HorizontalAlignment.Center)
 
         ' Example: version 2.5 gives "<Title> - Version 2.05(<mode>)".
         Text = My.Application.Info.Title & " - Version " & My.Application.Info.Version.Major & _

@@ -401,15 +401,15 @@ Partial Friend Class frmMain
         ' RW_Count1 is set to 4 before the oscilloscope window opens, whether the window is new or
         ' reused.
         RW_Count1 = 4
-        ' ocillofm must already hold a form before the first click, or IsDisposed throws. A form
+        ' oscillofm must already hold a form before the first click, or IsDisposed throws. A form
         ' that was disposed cannot be shown again, so a fresh one is built.
-        If ocillofm.IsDisposed Then
-            ocillofm = New frmoscillo
+        If oscillofm.IsDisposed Then
+            oscillofm = New frmoscillo
         End If
         ' ShowDialog does not dispose the window when it closes, so it is disposed only after OK.
         ' Otherwise the same instance, with its state, is shown again next time.
-        If Windows.Forms.DialogResult.OK = ocillofm.ShowDialog() Then
-            ocillofm.Dispose()
+        If Windows.Forms.DialogResult.OK = oscillofm.ShowDialog() Then
+            oscillofm.Dispose()
         End If
     End Sub
 End Class

@@ -185,13 +185,13 @@ Partial Class frmMain
         Dim colIndex As Integer
         Dim flgValue As Boolean
         Dim flgResult As Boolean
-        Dim erroidx, i As Integer            ' ERROR情報を保存する
+        Dim erroridx, i As Integer            ' ERROR情報を保存する
         ' Capacity 8 gives GetPrivateProfileString 7 characters plus the terminator. That is
         ' enough for "True" or "False" as written by subsplWriteFunc, but longer text is cut off
         ' and then fails to parse.
         Dim SB As New System.Text.StringBuilder(8)         ' StringBuilderオブジェクトを作る
         Dim oldBoolean() As Boolean
-        erroidx = 0 ' ERR情報をクリアする
+        erroridx = 0 ' ERR情報をクリアする
         ' Indexed directly by attribute number 1..255. Index 0 is unused.
         ReDim oldBoolean(255)
 
@@ -209,10 +209,10 @@ Partial Class frmMain
                 If flgResult = True Then
                     oldBoolean(colIndex) = My.Settings.Item("AttID_" & Format(colIndex, "000"))
                     My.Settings.Item("AttID_" & Format(colIndex, "000")) = flgValue
-                    erroidx = erroidx + 1
+                    erroridx = erroridx + 1
                 Else
                     ' フォーマットはOKではない場合、設定をリストアする
-                    For i = 1 To erroidx
+                    For i = 1 To erroridx
                         My.Settings.Item("AttID_" & Format(i, "000")) = oldBoolean(i)
                     Next
                     Return False
@@ -236,10 +236,10 @@ Partial Class frmMain
                 If flgResult = True Then
                     oldBoolean(colIndex) = Settings_Us.Default.Item("AttID_" & Format(colIndex, "000"))
                     Settings_Us.Default.Item("AttID_" & Format(colIndex, "000")) = flgValue
-                    erroidx = erroidx + 1
+                    erroridx = erroridx + 1
                 Else
                     ' フォーマットはOKではない場合、設定をリストアする
-                    For i = 1 To erroidx
+                    For i = 1 To erroridx
                         Settings_Us.Default.Item("AttID_" & Format(i, "000")) = oldBoolean(i)
                     Next
                     Return False

@@ -402,7 +402,7 @@ fncIsData_Error:
 		' Attribute IDs 0 and 31 write no attribute. They only raise TxFlag and count progress.
 		If shtAttID = 0 Or shtAttID = 31 Then
 			TxFlag = 1
-			gshtProgessCnt = gshtProgessCnt + 1
+			gshtProgressCnt = gshtProgressCnt + 1
 		Else
 			Attribute_Id = shtAttID
 			TxMessageID1 = 2

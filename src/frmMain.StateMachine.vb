@@ -41,11 +41,11 @@ Partial Friend Class frmMain
         Dim intDataId As Integer
         Dim objRet As Object
 
-        ' The program list is redrawn only when AccesFlag is 1, which a program file load
+        ' The program list is redrawn only when AccessFlag is 1, which a program file load
         ' sets, and the flag is cleared at 84. Example: command 1, direction 1, distance 1000
         ' with a dwell shows "Move +1000, S". Command 2 returning to 3 with repeat 5 shows
         ' "Repeat from3, 5".
-        If AccesFlag = 1 Then
+        If AccessFlag = 1 Then
             For i = 1 To 20
                 Select Case Prg_Cmd(i)
                     Case 0
@@ -83,7 +83,7 @@ Partial Friend Class frmMain
                 End Select
             Next i
         End If
-        AccesFlag = 0
+        AccessFlag = 0
 
         ' ComState 0 means not connected, and everything below, including all serial work, is
         ' skipped.
@@ -134,21 +134,21 @@ Partial Friend Class frmMain
             If MSComm1.PortOpen = True Then             'Data has come or not
                 ' Input is appended, not assigned, so a frame split across ticks is kept until
                 ' it is complete.
-                GetChar_Renamed = GetChar_Renamed & MSComm1.Input
+                RxChars = RxChars & MSComm1.Input
             End If
-            If RxState = 1 And Len(GetChar_Renamed) > 0 Then
+            If RxState = 1 And Len(RxChars) > 0 Then
                 TxBuffer1 = 0
                 ' While hunting (RxState 1), characters before the next 0x10 are thrown away,
                 ' which resynchronises after noise or a cut-off frame.
                 Do While TxBuffer1 = 0
-                    If GetChar_Renamed = "" Then
+                    If RxChars = "" Then
                         TxBuffer1 = 1
                     Else
-                        strShowMsg = Microsoft.VisualBasic.Left(GetChar_Renamed, 1)
-                        GetChar_Renamed = Microsoft.VisualBasic.Right(GetChar_Renamed, Len(GetChar_Renamed) - 1)
+                        strShowMsg = Microsoft.VisualBasic.Left(RxChars, 1)
+                        RxChars = Microsoft.VisualBasic.Right(RxChars, Len(RxChars) - 1)
                         If Asc(strShowMsg) = &H10 Then           'Identifier Found
                             RxState = 2
-                            GetChar2 = ""
+                            RxFrameChars = ""
                             TxBuffer1 = 1
                         End If
                     End If
@@ -162,22 +162,22 @@ Partial Friend Class frmMain
                 ' decoded at once.
                 TxBuffer1 = 0                           'get message ID
                 Do While TxBuffer1 = 0
-                    If GetChar_Renamed = "" Then                     'ends up waiting
+                    If RxChars = "" Then                     'ends up waiting
                         TxBuffer1 = 1
-                    ElseIf Microsoft.VisualBasic.Left(GetChar_Renamed, 1) = Chr(&H10) Then   ' if XON is returned
+                    ElseIf Microsoft.VisualBasic.Left(RxChars, 1) = Chr(&H10) Then   ' if XON is returned
                         ' A second 0x10 before the terminator discards the partial body and
                         ' starts the frame again.
-                        GetChar2 = ""
-                        GetChar_Renamed = Microsoft.VisualBasic.Right(GetChar_Renamed, Len(GetChar_Renamed) - 1)
-                    ElseIf Microsoft.VisualBasic.Left(GetChar_Renamed, 1) <> " " Then
-                        GetChar2 = GetChar2 & Microsoft.VisualBasic.Left(GetChar_Renamed, 1)
-                        GetChar_Renamed = Microsoft.VisualBasic.Right(GetChar_Renamed, Len(GetChar_Renamed) - 1)
+                        RxFrameChars = ""
+                        RxChars = Microsoft.VisualBasic.Right(RxChars, Len(RxChars) - 1)
+                    ElseIf Microsoft.VisualBasic.Left(RxChars, 1) <> " " Then
+                        RxFrameChars = RxFrameChars & Microsoft.VisualBasic.Left(RxChars, 1)
+                        RxChars = Microsoft.VisualBasic.Right(RxChars, Len(RxChars) - 1)
                     Else
                         ' A space with nothing collected yet is skipped, so only a non-empty
                         ' body ends the frame.
-                        GetChar_Renamed = Microsoft.VisualBasic.Right(GetChar_Renamed, Len(GetChar_Renamed) - 1)
+                        RxChars = Microsoft.VisualBasic.Right(RxChars, Len(RxChars) - 1)
 
-                        If GetChar2 <> "" Then
+                        If RxFrameChars <> "" Then
                             TxBuffer1 = 1
                             RxState = 3
                         End If
@@ -190,33 +190,33 @@ Partial Friend Class frmMain
                 ' Decoding mirrors 94-100. The first character holds RxMessageID1 and the
                 ' upper two MacId bits, and the second holds the lower four. Example:
                 ' characters 10 and 5 give RxMessageID1 2 and RtnMacId 37.
-                TxBuffer1 = Asc(Microsoft.VisualBasic.Left(GetChar2, 1))  'get Rtned Mac ID
-                GetChar2 = Microsoft.VisualBasic.Right(GetChar2, Len(GetChar2) - 1)
-                TxBuffer2 = Asc(Microsoft.VisualBasic.Left(GetChar2, 1))
-                GetChar2 = Microsoft.VisualBasic.Right(GetChar2, Len(GetChar2) - 1)
+                TxBuffer1 = Asc(Microsoft.VisualBasic.Left(RxFrameChars, 1))  'get Rtned Mac ID
+                RxFrameChars = Microsoft.VisualBasic.Right(RxFrameChars, Len(RxFrameChars) - 1)
+                TxBuffer2 = Asc(Microsoft.VisualBasic.Left(RxFrameChars, 1))
+                RxFrameChars = Microsoft.VisualBasic.Right(RxFrameChars, Len(RxFrameChars) - 1)
                 RxMessageID1 = TxBuffer1 \ &H4
                 RtnMacId = (TxBuffer1 Mod &H4) * &H10 + TxBuffer2
 
-                TxBuffer1 = Asc(Microsoft.VisualBasic.Left(GetChar2, 1))    'get Message ID 2 et bit 0
-                GetChar2 = Microsoft.VisualBasic.Right(GetChar2, Len(GetChar2) - 1)
+                TxBuffer1 = Asc(Microsoft.VisualBasic.Left(RxFrameChars, 1))    'get Message ID 2 et bit 0
+                RxFrameChars = Microsoft.VisualBasic.Right(RxFrameChars, Len(RxFrameChars) - 1)
                 ' The zero character sent after the ID2 character is skipped.
-                GetChar2 = Microsoft.VisualBasic.Right(GetChar2, Len(GetChar2) - 1)
+                RxFrameChars = Microsoft.VisualBasic.Right(RxFrameChars, Len(RxFrameChars) - 1)
                 RxMessageID2 = TxBuffer1 \ &H2
                 RxDataLength = 0
 
                 ' At most 8 data bytes are taken, and extra characters are dropped when
-                ' GetChar2 is cleared at 190. An odd trailing character becomes a byte with
+                ' RxFrameChars is cleared at 190. An odd trailing character becomes a byte with
                 ' low nibble 0. Unused slots up to RxData(8) are zeroed so bytes from the
                 ' previous frame do not linger.
                 For i = 1 To 8
                     TxBuffer1 = 0
                     TxBuffer2 = 0
-                    If GetChar2 <> "" Then
-                        TxBuffer1 = Asc(Microsoft.VisualBasic.Left(GetChar2, 1))
-                        GetChar2 = Microsoft.VisualBasic.Right(GetChar2, Len(GetChar2) - 1)
-                        If GetChar2 <> "" Then
-                            TxBuffer2 = Asc(Microsoft.VisualBasic.Left(GetChar2, 1))
-                            GetChar2 = Microsoft.VisualBasic.Right(GetChar2, Len(GetChar2) - 1)
+                    If RxFrameChars <> "" Then
+                        TxBuffer1 = Asc(Microsoft.VisualBasic.Left(RxFrameChars, 1))
+                        RxFrameChars = Microsoft.VisualBasic.Right(RxFrameChars, Len(RxFrameChars) - 1)
+                        If RxFrameChars <> "" Then
+                            TxBuffer2 = Asc(Microsoft.VisualBasic.Left(RxFrameChars, 1))
+                            RxFrameChars = Microsoft.VisualBasic.Right(RxFrameChars, Len(RxFrameChars) - 1)
                         End If
                         ' RxDataLength counts bytes, not characters, so 8 characters give 4.
                         RxDataLength = RxDataLength + 1
@@ -230,7 +230,7 @@ Partial Friend Class frmMain
                 ' is cleared only at 605, after a matching reply.
                 RxFlag = 1
                 RxState = 1
-                GetChar2 = ""
+                RxFrameChars = ""
                 NoResponseRepeat = 0
                 debug2 = debug1 Mod 1000
             End If
@@ -239,8 +239,8 @@ Partial Friend Class frmMain
             ' the Start caption on the next tick, and all flags are reset so a reconnect
             ' starts clean.
             If RtxRepeat > 5 Then
-                GetChar_Renamed = ""
-                GetChar2 = ""
+                RxChars = ""
+                RxFrameChars = ""
                 MSComm1.PortOpen = False
                 RtxRepeat = 0
                 NoResponseRepeat = 0
@@ -261,8 +261,8 @@ Partial Friend Class frmMain
             If NoResponseRepeat > 5 Then
                 ' Six 0.1 s timeouts in a row (counted at 272) end the connection: the port is
                 ' closed and every flag is reset, as for RtxRepeat above.
-                GetChar_Renamed = ""
-                GetChar2 = ""
+                RxChars = ""
+                RxFrameChars = ""
                 MSComm1.PortOpen = False
                 RtxRepeat = 0
                 NoResponseRepeat = 0
@@ -328,8 +328,8 @@ Partial Friend Class frmMain
             If TxFlag > 1 And Microsoft.VisualBasic.Timer - Waite1 > 0.1 Then  '0.1 sec no response
                 ' On timeout the same TxData goes out again on the next tick (TxFlag 1). The
                 ' receiver goes back to hunting for 0x10, and the miss is counted.
-                GetChar_Renamed = ""
-                GetChar2 = ""
+                RxChars = ""
+                RxFrameChars = ""
                 TxFlag = 1
                 NoResponseRepeat = NoResponseRepeat + 1
                 RxState = 1
@@ -502,7 +502,7 @@ Partial Friend Class frmMain
                             MsgBox(My.Resources.FRM_MAIN_MSG38, MsgBoxStyle.Exclamation)
                         End Try
                         ' Makes the next tick redraw the program list.
-                        AccesFlag = 1
+                        AccessFlag = 1
 
                         FileClose(1)
                         ReadFileFlag = 0
@@ -658,10 +658,10 @@ Partial Friend Class frmMain
                     If TxMessageID2 = 5 And (TxData(1) And 7) = (RxData(1) And 7) And TxData(2) = RxData(2) Then
                         ' For a parameter request (ID2 5), the low three bits of the service
                         ' byte and the attribute ID must echo the request, so a late reply to
-                        ' an older request is ignored. gshtProgessCnt counts confirmed replies
+                        ' an older request is ignored. gshtProgressCnt counts confirmed replies
                         ' while the parameter download (250-261) runs.
                         If mbParaInit Then
-                            gshtProgessCnt += 1
+                            gshtProgressCnt += 1
                         End If
                         ' This is the only place a request state moves on. Every state that
                         ' sets TxFlag 1 waits here, and the following state reads GetData and
@@ -2065,7 +2065,7 @@ Partial Friend Class frmMain
                                 ComState = 106
                             End If
                             TestFlag = 0
-                        ElseIf Not ocillofm.txt1.IsDisposed And ocillofm.IsStart Then
+                        ElseIf Not oscillofm.txt1.IsDisposed And oscillofm.IsStart Then
                             ComState = 285
                         Else
                             ' Nothing pending: run another polling cycle.
@@ -3480,7 +3480,7 @@ Partial Friend Class frmMain
                                 gobjDlgSetParaMsg.Owner = Me
                                 Timer1.Stop()
                                 gobjDlgSetParaMsg.Show()
-                                gshtProgessCnt = 0
+                                gshtProgressCnt = 0
                                 Timer1.Start()
                                 ' The form stays locked until 261, or until the no-response
                                 ' path re-enables it.
@@ -3701,12 +3701,12 @@ Partial Friend Class frmMain
                         gobjMsgbox.PrBarMSG2.Maximum = ParaDataGrid.Rows.Count - 1
                         ComState = ComState + 1
                         btnExport.BackColor = YellowColor
-                        mobjWaitTImer = Microsoft.VisualBasic.Timer
+                        mobjWaitTimer = Microsoft.VisualBasic.Timer
 
                     Case 281
                         If TxFlag = 0 Then
                             ' At least 0.1 s between export writes.
-                            If Microsoft.VisualBasic.Timer - mobjWaitTImer > 0.1 Then
+                            If Microsoft.VisualBasic.Timer - mobjWaitTimer > 0.1 Then
                                 intDataId = ParaDataGrid.Rows(RW_Count).Cells("DataID").Value
                                 If mCurrentculture.Name = "ja-JP" Then
                                     ' Rows without write permission skip straight to 282.
@@ -3734,7 +3734,7 @@ Partial Friend Class frmMain
                                         ComState = ComState + 1
                                     End If
                                 End If
-                                mobjWaitTImer = Microsoft.VisualBasic.Timer
+                                mobjWaitTimer = Microsoft.VisualBasic.Timer
                             End If
                         End If
 
@@ -3743,7 +3743,7 @@ Partial Friend Class frmMain
                             RW_Count = RW_Count + 1
                             ComState = ComState - 1
                             gobjMsgbox.PrBarMSG2.PerformStep()
-                            mobjWaitTImer = Microsoft.VisualBasic.Timer
+                            mobjWaitTimer = Microsoft.VisualBasic.Timer
                         Else
                             ComState = ComState + 1
                         End If
@@ -3770,7 +3770,7 @@ Partial Friend Class frmMain
                         End If
 
                     Case 285
-                        If ocillofm.IsStart And Not ocillofm.IsDisposed Then
+                        If oscillofm.IsStart And Not oscillofm.IsDisposed Then
                             If TxFlag = 0 Then
                                 ' The Stopwatch is Static, so it survives between ticks. State
                                 ' 285 starts it and 286 reads and resets it, so TimeData is
@@ -3789,16 +3789,16 @@ Partial Friend Class frmMain
                         End If
 
                     Case 286
-                        If ocillofm.IsStart And Not ocillofm.IsDisposed Then
+                        If oscillofm.IsStart And Not oscillofm.IsDisposed Then
                             ' The 48-bit value as 12 hex digits splits into three signed
                             ' 16-bit fields. Digits 0-3 come from RxData(8) and (7), digits
                             ' 4-7 from (6) and (5), and digits 8-11 from (4) and (3).
                             ' Convert.ToInt16 with base 16 reads "FFFE" as -2.
-                            ocillofm.PosData = Convert.ToInt16(GetData.ToString("X12").Substring(0, 4), 16)
-                            ocillofm.VelData = Convert.ToInt16(GetData.ToString("X12").Substring(4, 4), 16)
-                            ocillofm.TlqData = Convert.ToInt16(GetData.ToString("X12").Substring(8, 4), 16)
-                            ocillofm.TimeData = starttime.ElapsedMilliseconds
-                            ocillofm.oshiroDataset()
+                            oscillofm.PosData = Convert.ToInt16(GetData.ToString("X12").Substring(0, 4), 16)
+                            oscillofm.VelData = Convert.ToInt16(GetData.ToString("X12").Substring(4, 4), 16)
+                            oscillofm.TlqData = Convert.ToInt16(GetData.ToString("X12").Substring(8, 4), 16)
+                            oscillofm.TimeData = starttime.ElapsedMilliseconds
+                            oscillofm.oshiroDataset()
                             ' Loops back to 285 for the next sample while the scope window is
                             ' open and started.
                             ComState = 285

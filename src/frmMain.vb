@@ -297,7 +297,7 @@ Imports System.Globalization
     Friend WithEvents _Tab_Alarm As System.Windows.Forms.TabPage
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents btnUpdate As System.Windows.Forms.Button
-    Friend WithEvents LstAlram As System.Windows.Forms.ListView
+    Friend WithEvents LstAlarm As System.Windows.Forms.ListView
     Friend WithEvents _Tab_Help As System.Windows.Forms.TabPage
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents Label47 As System.Windows.Forms.Label
@@ -318,7 +318,7 @@ Imports System.Globalization
     Friend WithEvents btnExclRead As System.Windows.Forms.Button
     Friend WithEvents ParaSaveDlg As System.Windows.Forms.SaveFileDialog
     Friend WithEvents ParaOpenDlg As System.Windows.Forms.OpenFileDialog
-    Friend WithEvents _Tab_PatameterBatch As System.Windows.Forms.TabPage
+    Friend WithEvents _Tab_ParameterBatch As System.Windows.Forms.TabPage
     Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
     Friend WithEvents chkLangShow As System.Windows.Forms.CheckBox
     Friend WithEvents btnRestore As System.Windows.Forms.Button
@@ -355,14 +355,14 @@ Imports System.Globalization
     ''' Typed Object under Option Strict Off, so members called on it are bound at run time. A
     ''' misspelled member or an object of the wrong type fails only when that line runs.
     ''' </summary>
-    Dim mobjWaitTImer As Object
+    Dim mobjWaitTimer As Object
 
 
     '----------------------------------------------------------------
     '            param for duplicate deadware
     '----------------------------------------------------------------
     ''' <summary>
-    ''' Late bound like mobjWaitTImer, so calls on it are checked only at run time.
+    ''' Late bound like mobjWaitTimer, so calls on it are checked only at run time.
     ''' </summary>
     Private mobjLastUsed As Object
     Private mstrDispMacId As String

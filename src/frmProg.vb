@@ -37,7 +37,7 @@ Public Class frmProg
         Prg_Return(StepNumber) = Val(Text2(0).Text)
         Prg_Repeat(StepNumber) = Val(Text2(1).Text)
         ' Timer1_Tick redraws the program list only when this is 1.
-        AccesFlag = 1
+        AccessFlag = 1
         Me.Close()
     End Sub
 

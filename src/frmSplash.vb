@@ -2,7 +2,7 @@ Public Class frmSplash
 
     Private Sub frmSplash_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         lblProduct.Text = My.Resources.TITLEPRODUCT1 & vbCrLf & My.Resources.TITLEPRODUCT2
-        lblVersion.Text = My.Resources.TITLEVERSION & " " & My.Resources.FRM_VERISON_X1 & vbCrLf & My.Resources.FRM_VERISON_X2
+        lblVersion.Text = My.Resources.TITLEVERSION & " " & My.Resources.FRM_VERSION_X1 & vbCrLf & My.Resources.FRM_VERSION_X2
         lblCompany.Text = My.Resources.TITLECOMPANY & " " & My.Resources.FRM_COMPANY_X1 & vbCrLf & My.Resources.FRM_COMPANY_X2
         lblComment.Text = My.Resources.TITLECOMMENT & " " & My.Resources.FRM_COMMENT_X1 & vbCrLf & My.Resources.FRM_COMMENT_X2
     End Sub

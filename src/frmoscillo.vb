@@ -37,7 +37,7 @@ Public Class frmoscillo
 
     Private offset_X As Integer = 0
     Private point_X As Single = 0
-    Private bkscrrolpos As Point
+    Private bkScrollPos As Point
     Private gcount As Integer = 0
     Private csvsw As StreamWriter
 
@@ -203,9 +203,9 @@ Public Class frmoscillo
         Dim ltq As Single
         Dim lt As Integer
         Dim pen_p As New Pen(Color.Cyan, 3)
-        Dim valu_v As Integer
-        Dim valu_s As Integer
-        Dim pen_t As New Pen(Color.Yellow, 3)
+        Dim valu_tlq As Integer
+        Dim valu_vel As Integer
+        Dim pen_vel As New Pen(Color.Yellow, 3)
         Dim pen_tl As New Pen(Color.MediumSpringGreen, 3)
         Dim dx As Single = picoscillo.Width
         Dim dy As Single = picoscillo.Height
@@ -243,8 +243,8 @@ Public Class frmoscillo
             ' These lines negate each value, so positive readings plot above the zero line. Zero
             ' stays zero.
             lt = IIf(pdirect, -fitem.PosData, Math.Abs(fitem.PosData))
-            valu_s = IIf(fitem.VelData > 0, -fitem.VelData, Math.Abs(fitem.VelData))
-            valu_v = IIf(fitem.TlqData > 0, -fitem.TlqData, Math.Abs(fitem.TlqData))
+            valu_vel = IIf(fitem.VelData > 0, -fitem.VelData, Math.Abs(fitem.VelData))
+            valu_tlq = IIf(fitem.TlqData > 0, -fitem.TlqData, Math.Abs(fitem.TlqData))
             '位置
             rx = point_X
             ' Each segment starts at the previous sample's y. In every paint the first segment
@@ -264,9 +264,9 @@ Public Class frmoscillo
             ry = ly
 
             x = (Time_Scale / BASE_TIME) * offset_X + point_X
-            y = (valu_s / Vel_Scale) * lvoffset
+            y = (valu_vel / Vel_Scale) * lvoffset
 
-            If chkVel.Checked = True Then e.Graphics.DrawLine(pen_t, rx, ry, x, y)
+            If chkVel.Checked = True Then e.Graphics.DrawLine(pen_vel, rx, ry, x, y)
             ly = y
 
             ' トルク
@@ -276,7 +276,7 @@ Public Class frmoscillo
             x = (Time_Scale / BASE_TIME) * offset_X + point_X
             ' The raw current is in 0.01 A units. A reading of 250 is 2.5 A, which is one division
             ' at a scale of 2.5.
-            y = (valu_v * 0.01) / Tlq_Scale * lvoffset
+            y = (valu_tlq * 0.01) / Tlq_Scale * lvoffset
 
 
             If chkTlq.Checked = True Then e.Graphics.DrawLine(pen_tl, rx, ry, x, y)
@@ -290,7 +290,7 @@ Public Class frmoscillo
         ' Every paint redraws the whole list starting from the left edge.
         point_X = 0
         pen_p.Dispose()
-        pen_t.Dispose()
+        pen_vel.Dispose()
         pen_tl.Dispose()
 
     End Sub

@@ -25,8 +25,8 @@ Module modGlobal
     Public TxData(8), RxData(8) As Byte
     Public TxDataLength, RxDataLength As Byte
     Public GetData As Long
-    Public GetChar_Renamed As String = ""
-    Public GetChar2 As String = ""
+    Public RxChars As String = ""
+    Public RxFrameChars As String = ""
     Public RtxRepeat, NoResponseRepeat As Integer
     Public Waite1, ListTimer, ServoTimer, Prg_Timer1, TestTimer1 As Double
     Public debug1, debug2 As Integer
@@ -40,7 +40,7 @@ Module modGlobal
 
     'Requests from the window to the state machine
     Public ListReadFlag, ListWriteFlag, ParametersRequest, AddMotorFlag, SetServoCommand As Byte
-    Public StoreProgram, Prg_Start, TestFlag, ReadFileFlag, SaveFileFlag, TestFileFlag, AccesFlag As Byte
+    Public StoreProgram, Prg_Start, TestFlag, ReadFileFlag, SaveFileFlag, TestFileFlag, AccessFlag As Byte
     Public ServoData As Integer
     Public MonitorID As Short
     Public MonitorData As Integer
@@ -85,10 +85,10 @@ Module modGlobal
     Public gArryDataProc() As Object = New Object(1) {}
     ''' <summary>True: administrator; False: user.</summary>
     Public gblnUsrMode As Boolean
-    Public gintProductNmae, gintDriveNType, gintDriveEType, gintMotorName, gintMotorNType, gintMotorEType As Integer
+    Public gintProductName, gintDriveNType, gintDriveEType, gintMotorName, gintMotorNType, gintMotorEType As Integer
     Public gobjDlgSetParaMsg As DlgSetParaMsg
     Public gobjMsgbox As DlgProgressMsg
-    Public gshtArrIDCount, gshtProgessCnt, gshtSerialNo As Short
-    Public gstrDriverName, gstrSelectMotorType, gstrSlelctDriveType As String
+    Public gshtArrIDCount, gshtProgressCnt, gshtSerialNo As Short
+    Public gstrDriverName, gstrSelectMotorType, gstrSelectDriveType As String
 
 End Module

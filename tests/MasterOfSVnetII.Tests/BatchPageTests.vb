@@ -10,7 +10,7 @@ Public Class BatchPageTests
     ''' <summary>Rows as state 272 makes them, from (ID, value, width) triples.</summary>
     Private Shared Sub Fill(ByVal app As App, ByVal ParamArray rows() As Integer)
         app.Do(Sub()
-                   app.Main.SSTab1.SelectedTab = app.Main._Tab_PatameterBatch
+                   app.Main.SSTab1.SelectedTab = app.Main._Tab_ParameterBatch
                    For i As Integer = 0 To rows.Length - 1 Step 3
                        Dim r As DataGridViewRow = app.Main.ParaDataGrid.Rows(app.Main.ParaDataGrid.Rows.Add())
                        r.Cells("DataID").Value = rows(i).ToString
@@ -63,7 +63,7 @@ Public Class BatchPageTests
     Private Shared Function Import(ByVal app As App) As String
         app.Connect()
         app.Until(Function() app.Main.Text1(2).Text <> "")
-        app.Do(Sub() app.Main.SSTab1.SelectedTab = app.Main._Tab_PatameterBatch)
+        app.Do(Sub() app.Main.SSTab1.SelectedTab = app.Main._Tab_ParameterBatch)
         app.Do(Sub() app.Main.btnImport.PerformClick())
         Return App.Answer(seconds:=120)
     End Function

@@ -83,7 +83,7 @@ Public Class LinkTests
             app.Connect()
             app.Until(Function() gstrAlarm(3) <> "")
             app.Do(Sub() app.Main.SSTab1.SelectedTab = app.Main._Tab_Alarm)
-            Assert.Equal("1 00000011 Alarm 11|2 00000021 Alarm 21|3 00000000 |4 00000000 ", app.Ask(Function() String.Join("|", app.Main.LstAlram.Items.Cast(Of ListViewItem).Select(Function(r) String.Join(" ", r.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(c) c.Text))))))
+            Assert.Equal("1 00000011 Alarm 11|2 00000021 Alarm 21|3 00000000 |4 00000000 ", app.Ask(Function() String.Join("|", app.Main.LstAlarm.Items.Cast(Of ListViewItem).Select(Function(r) String.Join(" ", r.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(c) c.Text))))))
         End Using
     End Sub
 

@@ -705,15 +705,15 @@ Namespace My.Resources
             End Get
         End Property
 
-        Friend ReadOnly Property FRM_VERISON_X1() As String
+        Friend ReadOnly Property FRM_VERSION_X1() As String
             Get
-                Return ResourceManager.GetString("FRM_VERISON_X1", resourceCulture)
+                Return ResourceManager.GetString("FRM_VERSION_X1", resourceCulture)
             End Get
         End Property
 
-        Friend ReadOnly Property FRM_VERISON_X2() As String
+        Friend ReadOnly Property FRM_VERSION_X2() As String
             Get
-                Return ResourceManager.GetString("FRM_VERISON_X2", resourceCulture)
+                Return ResourceManager.GetString("FRM_VERSION_X2", resourceCulture)
             End Get
         End Property
 
