@@ -31,7 +31,7 @@ Partial Friend Class frmMain
         Dim TxBuffer1 As Int16
         Dim TxBuffer2 As Int16
         Dim intTemp As Integer
-        Dim Temp As Object
+        Dim objBits As Object
         Dim i As Byte
         Dim intBit As Integer
         Dim strFileName As String
@@ -42,7 +42,7 @@ Partial Friend Class frmMain
         Dim objRet As Object
 
         ' The program list is redrawn only when AccessFlag is 1, which a program file load
-        ' sets, and the flag is cleared at 84. Example: command 1, direction 1, distance 1000
+        ' sets, and the flag is cleared right after. Example: command 1, direction 1, distance 1000
         ' with a dwell shows "Move +1000, S". Command 2 returning to 3 with repeat 5 shows
         ' "Repeat from3, 5".
         If AccessFlag = 1 Then
@@ -104,7 +104,7 @@ Partial Friend Class frmMain
                 strShowMsg = Chr(TxBuffer1) & Chr(TxBuffer2)
 
                 ' TxMessageID2 is shifted left one bit and followed by a zero character. The
-                ' receiver undoes this at 165-168 by halving the first character and dropping
+                ' receiver undoes this below by halving the first character and dropping
                 ' the second, so a TxMessageID2 above 7 would produce a character of 16 or
                 ' more.
                 TxBuffer1 = TxMessageID2 * &H2
@@ -122,7 +122,7 @@ Partial Friend Class frmMain
                 Next i
 
                 ' Frame layout is the 0x10 start marker, then the header and data characters,
-                ' then a space as terminator. The receive loops at 118 and 135 depend on both
+                ' then a space as terminator. The receive loops below depend on both
                 ' markers.
                 MSComm1.Output = Chr(&H10) & strShowMsg & " "
                 Waite1 = Microsoft.VisualBasic.Timer
@@ -187,7 +187,7 @@ Partial Friend Class frmMain
 
             'Store Data to buffer
             If RxState = 3 Then
-                ' Decoding mirrors 94-100. The first character holds RxMessageID1 and the
+                ' Decoding mirrors the send above. The first character holds RxMessageID1 and the
                 ' upper two MacId bits, and the second holds the lower four. Example:
                 ' characters 10 and 5 give RxMessageID1 2 and RtnMacId 37.
                 TxBuffer1 = Asc(Microsoft.VisualBasic.Left(RxFrameChars, 1))  'get Rtned Mac ID
@@ -205,7 +205,7 @@ Partial Friend Class frmMain
                 RxDataLength = 0
 
                 ' At most 8 data bytes are taken, and extra characters are dropped when
-                ' RxFrameChars is cleared at 190. An odd trailing character becomes a byte with
+                ' RxFrameChars is cleared below. An odd trailing character becomes a byte with
                 ' low nibble 0. Unused slots up to RxData(8) are zeroed so bytes from the
                 ' previous frame do not linger.
                 For i = 1 To 8
@@ -227,7 +227,7 @@ Partial Friend Class frmMain
                 Next i
 
                 ' RxFlag 1 marks RxData as fresh for the decode blocks and the reply check. It
-                ' is cleared only at 605, after a matching reply.
+                ' is cleared only by the reply check below, after a match.
                 RxFlag = 1
                 RxState = 1
                 RxFrameChars = ""
@@ -259,7 +259,7 @@ Partial Friend Class frmMain
 
             'Command No Response
             If NoResponseRepeat > 5 Then
-                ' Six 0.1 s timeouts in a row (counted at 272) end the connection: the port is
+                ' Six 0.1 s timeouts in a row (counted below) end the connection: the port is
                 ' closed and every flag is reset, as for RtxRepeat above.
                 RxChars = ""
                 RxFrameChars = ""
@@ -374,9 +374,9 @@ Partial Friend Class frmMain
             If RxFlag = 1 And RxMessageID2 = 4 And RxData(2) = 21 And RxDataLength = 4 Then
                 ' Attribute 21: inputs use six bits (mask 0x3F) and outputs three (mask 0x07),
                 ' both shown in hex.
-                lblINsts.Text = CStr("0x" & Hex(RxData(3) And &H3F).ToString)
+                lblINsts.Text = "0x" & Hex(RxData(3) And &H3F)
                 lblINsts.BackColor = NormalColor
-                lblOUTsts.Text = CStr("0x" & Hex(RxData(4) And &H7).ToString)
+                lblOUTsts.Text = "0x" & Hex(RxData(4) And &H7)
                 lblOUTsts.BackColor = NormalColor
             End If
 
@@ -385,9 +385,9 @@ Partial Friend Class frmMain
                 ' RxMessageID2 2 is the reply to the ID2 3 servo command (state 80). Only its
                 ' first data byte is mapped onto labels 0-7, and RxData(2) is not checked for
                 ' this frame.
-                Temp = RxData(1)
+                objBits = RxData(1)
                 For i = 0 To 7
-                    If Temp Mod &H2 <> 0 Then
+                    If objBits Mod &H2 <> 0 Then
                         If i < 3 Then
                             Label6(i).Text = "ON"
                             Label6(i).BackColor = System.Drawing.ColorTranslator.FromOle(QBColor(10))
@@ -406,7 +406,7 @@ Partial Friend Class frmMain
                         Label6(i).Text = "OFF"
                         Label6(i).BackColor = NormalColor
                     End If
-                    Temp = Temp \ &H2
+                    objBits = objBits \ &H2
                 Next i
             End If
 
@@ -429,7 +429,7 @@ Partial Friend Class frmMain
                 ' the network data panel. Any read reply with at least two value bytes passes
                 ' this filter, so RxData(2) picks the label.
                 If RxData(2) = 1 Then
-                    LblNetData(1).Text = Hex(RxData(3) + RxData(4) * &H100).ToString
+                    LblNetData(1).Text = Hex(RxData(3) + RxData(4) * &H100)
                     LblNetData(1).BackColor = NormalColor
                 ElseIf RxData(2) = 2 Then
                     ' Capping the high byte at 127 keeps the shown value at or below 32767
@@ -459,7 +459,7 @@ Partial Friend Class frmMain
                     LblNetData(4).Text = Replace(Str(TxBuffer1 \ 100) & "." & VB.Format(TxBuffer1 Mod 100, "00"), " ", "")
                     LblNetData(4).BackColor = NormalColor
                 ElseIf RxData(2) = 18 Then
-                    LblNetData(5).Text = Hex(RxData(3) + RxData(4) * &H100).ToString
+                    LblNetData(5).Text = Hex(RxData(3) + RxData(4) * &H100)
                     LblNetData(5).BackColor = NormalColor
                 End If
                 ' This is the ID of the drive that answered, not the one addressed.
@@ -485,7 +485,7 @@ Partial Friend Class frmMain
                         Try
                             For i = 1 To 20
                                 ' Nine fields per step for 20 steps, read in the same order
-                                ' WriteLine at 435 writes them. Changing either order breaks files
+                                ' the WriteLine below writes them. Changing either order breaks files
                                 ' written by the other.
                                 Input(1, Prg_Cmd(i))
                                 Input(1, Prg_Distance(i))
@@ -525,7 +525,7 @@ Partial Friend Class frmMain
                     CD2Open.FileName = CD2Save.FileName
                     If CD2Open.FileName <> "" Then
                         ' WriteLine writes comma-separated fields, one step per line, which is
-                        ' the format Input reads back at 401-409.
+                        ' the format Input reads back above.
                         FileOpen(1, CD2Open.FileName, OpenMode.Output)
                         For i = 1 To 20
                             WriteLine(1, Prg_Cmd(i), Prg_Distance(i), Prg_Direction(i), Prg_Velocity(i), Prg_Accel(i), Prg_Stop(i), Prg_RefDir(i), Prg_Return(i), Prg_Repeat(i))
@@ -765,7 +765,7 @@ Partial Friend Class frmMain
                         ComState = ComState + 1
 
                     ' Reads attributes 1 to 4 in turn (RW_Count 1-4). The replies fill
-                    ' LblNetData through the decode at 356.
+                    ' LblNetData through the decode above.
                     Case 2                    'Servo ID Request
                         If TxFlag = 0 Then
                             TxMessageID1 = 2
@@ -1072,7 +1072,7 @@ Partial Friend Class frmMain
                                 RW_Count = 1
 
                                 ' Broadcast to MacId 0 with ID1 and ID2 at 0 and one data byte
-                                ' from Combo6. No reply can pass the check at 540, because ID2
+                                ' from Combo6. No reply can pass the reply check, because ID2
                                 ' 0 would need a reply ID2 of -1. The state therefore moves on
                                 ' after 0.1 s by itself and clears the retry counters the
                                 ' unanswered frame raised.
@@ -1121,7 +1121,7 @@ Partial Friend Class frmMain
                         If Microsoft.VisualBasic.Timer - ServoTimer > mSERVERWAITTIME Then
                             ' Resetting the retry counters on every step means timeouts from
                             ' absent IDs do not add up across IDs toward the disconnect limit
-                            ' at 213.
+                            ' of six timeouts.
                             TxFlag = 0
                             RtxRepeat = 0
                             NoResponseRepeat = 0
@@ -1146,7 +1146,7 @@ Partial Friend Class frmMain
                                 NumberOfMotors = NumberOfMotors + 1
                             End If
                         Next i
-                        ' The port is closed after the search. Command1.PerformClick at 969
+                        ' The port is closed after the search. Command1.PerformClick below
                         ' then runs the Start button handler as if it had been clicked.
                         MSComm1.PortOpen = False
                         ComState = 0
@@ -1323,9 +1323,9 @@ Partial Friend Class frmMain
                                 ' marryMenuCnt picks which conversion shows the value, and
                                 ' state 32 picks its parse by the same flag.
                                 If marryMenuCnt(RW_Count) = False Then
-                                    Text2(RW_Count).Text = funcDecToHex(GetData, CByte(mtglbtnArry(RW_Count).Tag)).ToString
+                                    Text2(RW_Count).Text = funcDecToHex(GetData, mtglbtnArry(RW_Count).Tag)
                                 Else
-                                    Text2(RW_Count).Text = funcHexToDec(GetData, CByte(mtglbtnArry(RW_Count).Tag)).ToString()
+                                    Text2(RW_Count).Text = funcHexToDec(GetData, mtglbtnArry(RW_Count).Tag).ToString()
                                 End If
 
                                 Text2(RW_Count).BackColor = NormalColor
@@ -1370,13 +1370,13 @@ Partial Friend Class frmMain
                                     End If
 
                                     If marryMenuCnt(ListIndex) = False Then
-                                        SetData = CInt(funcHexToDec2(Text2(ListIndex).Text, CByte(mtglbtnArry(ListIndex).Tag)))
+                                        SetData = funcHexToDec2(Text2(ListIndex).Text, mtglbtnArry(ListIndex).Tag)
                                     Else
-                                        SetData = CInt(funcHexToDec(Text2(ListIndex).Text, CByte(mtglbtnArry(ListIndex).Tag)))
+                                        SetData = funcHexToDec(Text2(ListIndex).Text, mtglbtnArry(ListIndex).Tag)
                                     End If
 
                                     ' Exactly Tag bytes are filled, little-endian, with
-                                    ' negatives in two's complement as at 783.
+                                    ' negatives in two's complement as in state 13.
                                     For i = 1 To CByte(mtglbtnArry(ListIndex).Tag)
                                         TxData(2 + i) = SetData And &HFF
                                         SetData = (SetData - TxData(2 + i)) \ 256
@@ -1427,9 +1427,9 @@ Partial Friend Class frmMain
                                 ListProperty(ListIndex) = RxDataLength - 2
 
                                 If marryMenuCnt(ListIndex) = False Then
-                                    Text2(ListIndex).Text = funcDecToHex(GetData, CByte(mtglbtnArry(ListIndex).Tag)).ToString
+                                    Text2(ListIndex).Text = funcDecToHex(GetData, mtglbtnArry(ListIndex).Tag)
                                 Else
-                                    Text2(ListIndex).Text = funcHexToDec(GetData, CByte(mtglbtnArry(ListIndex).Tag)).ToString()
+                                    Text2(ListIndex).Text = funcHexToDec(GetData, mtglbtnArry(ListIndex).Tag).ToString()
                                 End If
 
                                 Text2(ListIndex).BackColor = NormalColor
@@ -1556,7 +1556,7 @@ Partial Friend Class frmMain
                             TxMessageID2 = 5
                             TxData(1) = 2
                             TxData(2) = 34
-                            ' Two bytes, little-endian; negatives are encoded as at 783.
+                            ' Two bytes, little-endian; negatives are encoded as in state 13.
                             TxData(3) = SetData And &HFF
                             SetData = (SetData - TxData(3)) \ 256
                             TxData(4) = SetData And &HFF
@@ -1922,10 +1922,10 @@ Partial Friend Class frmMain
                             TxMessageID2 = 3
                             If ((mServoCommand(0).Text <> String.Empty) And (mServoCommand(1).Text <> String.Empty)) Then
 
-                                SetData = CInt(mServoCommand(0).Text)
+                                SetData = mServoCommand(0).Text
 
                                 ServoData = SetData
-                                MonitorID = CShort(mServoCommand(1).Text)
+                                MonitorID = mServoCommand(1).Text
 
                                 ' The command value goes out as two bytes, little-endian. An
                                 ' optional third byte carries the monitor ID and is left out
@@ -1963,7 +1963,7 @@ Partial Friend Class frmMain
                             ' More than two bytes means a monitor value came back.
                             If RxDataLength > 2 Then     'macID and data1
                                 mServoCommand(2).Text = GetData
-                                MonitorData = CInt(GetData)
+                                MonitorData = GetData
                                 mServoCommand(2).BackColor = NormalColor
                             Else
                                 mServoCommand(2).Text = ""
@@ -3717,7 +3717,7 @@ Partial Friend Class frmMain
                                         TxData(2) = intDataId
                                         ' The raw value from the cell Tag is sent, not the
                                         ' cell text.
-                                        TxDataLength = fncSendDataEdit(CInt(ParaDataGrid.Rows(RW_Count).Cells("DATAVALUE").Tag))
+                                        TxDataLength = fncSendDataEdit(ParaDataGrid.Rows(RW_Count).Cells("DATAVALUE").Tag)
                                         TxFlag = 1
                                     Else
                                         ComState = ComState + 1
@@ -3728,7 +3728,7 @@ Partial Friend Class frmMain
                                         TxMessageID2 = 5
                                         TxData(1) = 2
                                         TxData(2) = intDataId
-                                        TxDataLength = fncSendDataEdit(CInt(ParaDataGrid.Rows(RW_Count).Cells("DATAVALUE").Tag))
+                                        TxDataLength = fncSendDataEdit(ParaDataGrid.Rows(RW_Count).Cells("DATAVALUE").Tag)
                                         TxFlag = 1
                                     Else
                                         ComState = ComState + 1
