@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 Imports Xunit
 
-''' <summary>The Basic page: servo I/O, motion and gain values, servo message, basic settings, input checks (issue 7).</summary>
+''' <summary>The Basic page: servo I/O, motion and gain values, servo message, basic settings, input checks.</summary>
 Public Class BasicPageTests
 
     <Fact>

@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Windows.Forms
 Imports Xunit
 
-''' <summary>The parameter batch page and the parameter selection settings (issue 10).</summary>
+''' <summary>The parameter batch page and the parameter selection settings.</summary>
 Public Class BatchPageTests
 
     Private Shared ReadOnly IniFile As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Setting.ini")

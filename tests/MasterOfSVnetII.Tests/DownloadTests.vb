@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 Imports Xunit
 
-''' <summary>The download of a parameter set of the shipped workbook (issue 9), and the rules of its dialogs.</summary>
+''' <summary>The download of a parameter set of the shipped workbook, and the rules of its dialogs.</summary>
 Public Class DownloadTests
 
     ''' <summary>Opens SelectParaDlg from _Command9_4 (shown: that click), picks a node (brand\type\series\model indexes) and a serial number, clicks OK (the click's end is returned).</summary>

@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Windows.Forms
 Imports Xunit
 
-''' <summary>The Environment page and the oscilloscope window (issue 13).</summary>
+''' <summary>The Environment page and the oscilloscope window.</summary>
 Public Class EnvironmentTests
 
     Private Shared ReadOnly IniFile As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Setting.ini")

@@ -1,7 +1,7 @@
 Imports System.IO
 Imports Xunit
 
-''' <summary>The inspection: limits file, run, verdicts and report (issue 12).</summary>
+''' <summary>The inspection: limits file, run, verdicts and report.</summary>
 Public Class InspectionTests
 
     ''' <summary>

@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Windows.Forms
 Imports Xunit
 
-''' <summary>The start of the program, and the search, connection and watch of a drive (issues 5 and 6).</summary>
+''' <summary>The start of the program, and the search, connection and watch of a drive.</summary>
 Public Class LinkTests
 
     Private Shared ReadOnly IniFile As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Setting.ini")

@@ -1,6 +1,6 @@
 Imports Xunit
 
-''' <summary>The Parameters page: read ten rows, write and read one, hex/dec, save, initialise (issue 8).</summary>
+''' <summary>The Parameters page: read ten rows, write and read one, hex/dec, save, initialise.</summary>
 Public Class ParameterPageTests
 
     ''' <summary>The user opens the Parameters page, waits for its first read, types the start ID and waits for its ten rows.</summary>

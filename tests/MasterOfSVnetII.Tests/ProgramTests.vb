@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Windows.Forms
 Imports Xunit
 
-''' <summary>The program page: edit a step, store the program in the drive, run it, save and load it (issue 11).</summary>
+''' <summary>The program page: edit a step, store the program in the drive, run it, save and load it.</summary>
 Public Class ProgramTests
 
     ''' <summary>Clicks step n's number, picks the command kind (0 none, 1 Move, 2 Repeat, 3 END) in frmProg, fills it and answers it.</summary>
@@ -104,7 +104,7 @@ Public Class ProgramTests
                        app.Main.SSTab1.SelectedTab = app.Main._Tab_Parameters
                    End Sub)
             app.Until(Function() app.Main.Text2(7).Text <> "", 30)
-            Assert.Equal("1,20,28673,4464,0,2000,3000,500", app.Ask(Function() String.Join(",", From i In Enumerable.Range(0, 8) Select app.Main.Text2(CShort(i)).Text)))
+            Assert.Equal("1,20,28673,4464,0,2000,3000,500", app.Ask(Function() String.Join(",", From i In Enumerable.Range(0, 8) Select app.Main.Text2(i).Text)))
         End Using
     End Sub
 
