@@ -36,7 +36,7 @@ Public Class DlgSetParaMsg
             ' causes no repaint.
             If intRefreshCheck <> gshtProgressCnt Then
                 PrBarMSG.Refresh()
-                PrBarMSG.Value = CInt(gshtProgressCnt)
+                PrBarMSG.Value = gshtProgressCnt
                 intRefreshCheck = gshtProgressCnt
 
             End If

@@ -71,7 +71,7 @@ Public Class FormNameDlg
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         Dim i, j, n, intAt, intVal As Integer
         'Codes to look up in the parameter data.
-        Dim strPName, strVal() As String
+        Dim strDriveCode, strMotorCode() As String
         ' -1 means no data set has matched yet.
         intAt = -1
         'Clear the global array for the user program.
@@ -79,16 +79,16 @@ Public Class FormNameDlg
             gArryDataProc(n) = Nothing
         Next n
         'Build the drive code for column 1.
-        strPName = "N" & cmbDriveNType.Text & "E" & cmbDriveEType.Text
+        strDriveCode = "N" & cmbDriveNType.Text & "E" & cmbDriveEType.Text
         'Build the motor code for column 2.
-        strVal = {"TS", cmbMotorName.Text, "N", cmbMotorNType.Text, "E", cmbMotorEType.Text}
+        strMotorCode = {"TS", cmbMotorName.Text, "N", cmbMotorNType.Text, "E", cmbMotorEType.Text}
 
         For i = 0 To gDataPara.Length - 1
             For j = 1 To gDataPara(i).ArrayData.GetLength(1)
                 'Check to see if the selection of the items are correct.
                 If intAt = -1 And (cmbDriveName.Text = gDataPara(i).ArrayData(4, j).ToString) And
-                    (strPName = gDataPara(i).ArrayData(1, j).ToString) And
-                    (String.Concat(strVal) = gDataPara(i).ArrayData(2, j).ToString) Then
+                    (strDriveCode = gDataPara(i).ArrayData(1, j).ToString) And
+                    (String.Concat(strMotorCode) = gDataPara(i).ArrayData(2, j).ToString) Then
                     'If the array does not have the size for this data set,
                     'create it anew with that size.
                     If Not gArryDataProc.Length - 1 = gDataPara(i).ArryID.Length + 2 Then

@@ -40,7 +40,7 @@ Public Class SelectParaDlg
             lblSelectType.Text = Space(62)
             Me.Text = My.Resources.FRM_SLTPARA_MSG01 + My.Application.Info.Title
             TrvPara.HideSelection = False
-            txtSerialNo.Text = CInt(gshtSerialNo)
+            txtSerialNo.Text = gshtSerialNo
 
             ' There is one slot per parameter data set, so the number of distinct brands across
             ' all records must not exceed gDataPara.Length. Unused slots stay Nothing, which ends
@@ -132,7 +132,7 @@ Public Class SelectParaDlg
                 End If
 
                 strBrandName = strParaBrandBodyName(inti).ToString
-                strBrandDisplayName = CStr(StrConv(strBrandName, vbWide))
+                strBrandDisplayName = StrConv(strBrandName, vbWide)
                 '種類を新たに追加
                 TrvPara.Nodes.Add(strBrandDisplayName)
                 ' intNodeCount rises once per added brand, so it indexes the root node just added.
@@ -178,7 +178,7 @@ Public Class SelectParaDlg
 
                                 '　モーター情報を取得
                                 For intl = 0 To strParaBrandName.GetLength(1) - 1
-                                    strBrandBodyCheckName = CStr(gDataPara(intj).ArrayData(1, intk).ToString.Substring(0, 3))
+                                    strBrandBodyCheckName = gDataPara(intj).ArrayData(1, intk).ToString.Substring(0, 3)
                                     'モーター名称が一致している場合、そこへ接点に付け足す
                                     If strBrandBodyCheckName = strParaBrandName(intj, intl) Then
                                         tnodeBrand(intj, intl).Nodes.Add(tnodeBodys(intk))
@@ -190,7 +190,7 @@ Public Class SelectParaDlg
 
                         '　モーター情報を取得(機種検索用)
                         strDriveTypeName = gDataPara(intj).SensorName.Replace(strBrandName, String.Empty)
-                        strDriveTypeName = CStr(StrConv(strDriveTypeName, vbWide))
+                        strDriveTypeName = StrConv(strDriveTypeName, vbWide)
                         ' Trim runs after widening; String.Trim also strips the full-width space
                         ' U+3000 that vbWide turns spaces into.
                         strDriveTypeName = strDriveTypeName.Trim
@@ -228,20 +228,20 @@ Public Class SelectParaDlg
 
         Dim mystrArray As Array
         Dim mystrBrand As Array
-        Dim tndeNode As New TreeNode '見つかった接点がセットされる
+        Dim tnodeSelectNode As New TreeNode '見つかった接点がセットされる
 
         Dim strSelectTree As String
-        Dim strstrBrand As String
+        Dim strBrand As String
 
         If IsNothing(TrvPara.SelectedNode) Then
             MsgBox(My.Resources.FRM_SLTPARA_ERR01, MsgBoxStyle.Exclamation)
         Else
             Dim strSelectBody As String
-            tndeNode = TrvPara.SelectedNode
+            tnodeSelectNode = TrvPara.SelectedNode
             ' Texts were widened when the tree was built; narrowing restores half-width "/" and
             ' ":" so the splits below can find them.
             strSelectBody = _
-                CStr(StrConv(tndeNode.Text, vbNarrow)) '全角を半角に変換
+                StrConv(tnodeSelectNode.Text, vbNarrow) '全角を半角に変換
 
             'ブランド名を分解
             If strSelectBody.IndexOf("/", 0) >= 0 Then
@@ -256,20 +256,20 @@ Public Class SelectParaDlg
                 Exit Sub
             End If
 
-            strstrBrand = mystrArray(0).ToString
+            strBrand = mystrArray(0).ToString
             ' Only the part before ":" is the drive type; with no colon the whole text is used.
-            mystrBrand = strstrBrand.Split(":")
+            mystrBrand = strBrand.Split(":")
             gstrSelectDriveType = mystrBrand(0)
 
             ' The tree is brand > drive type > series > model, so three Parent steps from a model
             ' node reach the brand root, whose narrowed text prefixes the driver name.
-            strSelectTree = StrConv(tndeNode.Parent.Parent.Parent.Text, vbNarrow)
+            strSelectTree = StrConv(tnodeSelectNode.Parent.Parent.Parent.Text, vbNarrow)
 
             'ブランド名を合体
             gstrDriverName = strSelectTree & mystrBrand(0)
 
-            ' 32767 is the largest Short value, the type the serial number is stored in.
-            If Val(txtSerialNo.Text) <= 32767 Then
+            ' The serial number is stored in a Short.
+            If Val(txtSerialNo.Text) <= Short.MaxValue Then
                 gshtSerialNo = CShort(Val(txtSerialNo.Text))
             Else
                 MsgBox(My.Resources.FRM_SLTPARA_ERR03, MsgBoxStyle.Exclamation)

@@ -125,11 +125,11 @@ Partial Friend Class frmMain
         Dim Index As Short = Array.IndexOf(mtglbtnArry, sender)
         Dim bytLen As Byte = CByte(mtglbtnArry(Index).Tag)
         Dim strValue As String = Text2(Index).Text
-        marryMenuCnt(Index) = Not mtglbtnArry(Index).Checked
-        Text2(Index).Tag = marryMenuCnt(Index)
-        mtglbtnArry(Index).Text = If(marryMenuCnt(Index), My.Resources.FRM_MAIN_DEC, My.Resources.FRM_MAIN_HEX)
+        marryShowDec(Index) = Not mtglbtnArry(Index).Checked
+        Text2(Index).Tag = marryShowDec(Index)
+        mtglbtnArry(Index).Text = If(marryShowDec(Index), My.Resources.FRM_MAIN_DEC, My.Resources.FRM_MAIN_HEX)
         If strValue = String.Empty Or strValue = "-" Then Exit Sub
-        If marryMenuCnt(Index) Then
+        If marryShowDec(Index) Then
             Text2(Index).Text = funcHexToDec2(strValue, bytLen).ToString
         Else
             Text2(Index).Text = funcDecToHex(CLng(strValue), bytLen)
@@ -138,7 +138,7 @@ Partial Friend Class frmMain
 
     ''' <summary>Administrator: choose a drive/motor set of the workbook and download it (states 250-261).</summary>
     Private Sub Command9_4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _Command9_4.Click
-        If SelectParaDlg.ShowDialog(Me) = System.Windows.Forms.DialogResult.OK AndAlso subSelectParaSet() Then
+        If SelectParaDlg.ShowDialog(Me) = System.Windows.Forms.DialogResult.OK AndAlso funcSelectParaSet() Then
             ParametersRequest = 4
         End If
     End Sub
@@ -147,7 +147,7 @@ Partial Friend Class frmMain
     ''' Copies the set chosen in SelectParaDlg (drive code / motor code) into gArryDataProc and
     ''' gArryAttID, laid out as FormNameDlg lays them out. False when no sheet holds the set.
     ''' </summary>
-    Private Function subSelectParaSet() As Boolean
+    Private Function funcSelectParaSet() As Boolean
         Dim i, j, n As Integer
         For i = 0 To gDataPara.Length - 1
             For j = 1 To gDataPara(i).ArrayData.GetLength(1)

@@ -60,7 +60,7 @@ Partial Friend Class frmMain
                     ' Only the lowest-numbered device with a MacIdList flag of 1 is taken; the
                     ' MacId = 0 test stops later matches overwriting it.
                     If MacIdList(i) = 1 And MacId = 0 Then
-                        MacId = CByte(i)
+                        MacId = i
                     End If
                 Next i
             End If

@@ -126,7 +126,7 @@ Partial Friend Class frmMain
     ''' <summary>
     ''' Upper bound 9 gives ten flags, indices 0 to 9.
     ''' </summary>
-    Private marryMenuCnt(9) As Boolean
+    Private marryShowDec(9) As Boolean
 	
 	'Menu2>Manual 下限リミット値
     Private mGainCommand(6) As TextBox

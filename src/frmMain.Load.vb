@@ -38,9 +38,9 @@ Partial Friend Class frmMain
         Dim mUsrRName As String
 
 
-        Dim mStrPath_BuGrp = New System.Text.StringBuilder(256)
+        Dim mStrPath_Prg = New System.Text.StringBuilder(256)
         Dim mStrPath_Std = New System.Text.StringBuilder(256)
-        Dim mStrPathDesk = New System.Text.StringBuilder(256)
+        Dim mStrPath_Rpt = New System.Text.StringBuilder(256)
         Dim mStrPath_File = New System.Text.StringBuilder(256)  'file path
 
         Dim splashFrm As frmSplash = CType(My.Application.SplashScreen, frmSplash)
@@ -156,8 +156,8 @@ Partial Friend Class frmMain
         mtglbtnArry(9) = chkTglNum9
 
         'string check
-        For i = 0 To marryMenuCnt.GetLength(0) - 1
-            marryMenuCnt(i) = True
+        For i = 0 To marryShowDec.GetLength(0) - 1
+            marryShowDec(i) = True
             Text2(i).Tag = True
             mtglbtnArry(i).Tag = 4
 
@@ -201,7 +201,7 @@ Partial Friend Class frmMain
         mCurrentculture = Thread.CurrentThread.CurrentUICulture
         ' The settings object chosen here must match the one written to in the user-mode branch
         ' below, or the AttID changes would not show in the grid.
-        If mCurrentculture.Name = "ja-JP" Then     'Japanese
+        If mCurrentculture.Name = My.MyApplication.CU_JP Then     'Japanese
             DataPropertyGrid.SelectedObject = My.Settings               'Define each objects
         Else
             DataPropertyGrid.SelectedObject = Settings_Us.Default       'Define each objects
@@ -286,9 +286,9 @@ Partial Friend Class frmMain
                 WritePrivateProfileString(My.Resources.Resources.KEYFILEPATH, "ParaExcel", txtParaFile.Text, mIniFileName)
             End If
 
-            GetPrivateProfileString(My.Resources.Resources.KEYFILEPATH, "PrgFilePath", mUsrFName, mStrPath_BuGrp, mStrPath_BuGrp.Capacity, mIniFileName)
-            If Not (mStrPath_BuGrp.ToString = Nothing) Then
-                txtPRGFile.Text = mStrPath_BuGrp.ToString
+            GetPrivateProfileString(My.Resources.Resources.KEYFILEPATH, "PrgFilePath", mUsrFName, mStrPath_Prg, mStrPath_Prg.Capacity, mIniFileName)
+            If Not (mStrPath_Prg.ToString = Nothing) Then
+                txtPRGFile.Text = mStrPath_Prg.ToString
             Else
                 txtPRGFile.Text = mUsrFName.ToString
                 WritePrivateProfileString(My.Resources.Resources.KEYFILEPATH, "PrgFilePath", mUsrFName, mIniFileName)
@@ -302,9 +302,9 @@ Partial Friend Class frmMain
                 WritePrivateProfileString(My.Resources.Resources.KEYFILEPATH, "StdFilePath", mUsrDName, mIniFileName)
             End If
 
-            GetPrivateProfileString(My.Resources.Resources.KEYFILEPATH, "RptFilePath", mUsrRName, mStrPathDesk, mStrPathDesk.Capacity, mIniFileName)
-            If Not (mStrPathDesk.ToString = Nothing) Then
-                txtRPTFile.Text = mStrPathDesk.ToString
+            GetPrivateProfileString(My.Resources.Resources.KEYFILEPATH, "RptFilePath", mUsrRName, mStrPath_Rpt, mStrPath_Rpt.Capacity, mIniFileName)
+            If Not (mStrPath_Rpt.ToString = Nothing) Then
+                txtRPTFile.Text = mStrPath_Rpt.ToString
             Else
                 txtRPTFile.Text = mUsrRName.ToString
                 WritePrivateProfileString(My.Resources.Resources.KEYFILEPATH, "RptFilePath", mUsrRName, mIniFileName)
@@ -397,7 +397,7 @@ Partial Friend Class frmMain
             _Command9_4.Enabled = False
             grpFileSet.Size = New System.Drawing.Size(367, 46)
 
-            If mCurrentculture.Name = "ja-JP" Then     'Japanese
+            If mCurrentculture.Name = My.MyApplication.CU_JP Then     'Japanese
                 For j = 210 To 255 Step 1
                     ' Format(j, "000") builds names such as "AttID_210". This changes only the
                     ' in-memory settings and does not save them.
@@ -461,8 +461,8 @@ Partial Friend Class frmMain
         ' A minimized window reports off-screen coordinates, so saving them then would restore the
         ' form out of view.
         If WindowState <> FormWindowState.Minimized Then
-            SaveSetting(My.Application.Info.Title, "Settings", "MainLeft", CStr(Left))
-            SaveSetting(My.Application.Info.Title, "Settings", "MainTop", CStr(Top))
+            SaveSetting(My.Application.Info.Title, "Settings", "MainLeft", Left)
+            SaveSetting(My.Application.Info.Title, "Settings", "MainTop", Top)
         End If
     End Sub
 

@@ -335,8 +335,8 @@ Partial Friend Class frmMain
         If e.KeyChar = Chr(13) And textitem.Text <> String.Empty Then
             ' The Enabled check keeps Enter from triggering a write whose button is currently
             ' disabled.
-            If Command14(CShort(Index)).Enabled Then
-                Command14(CShort(Index)).PerformClick()
+            If Command14(Index).Enabled Then
+                Command14(Index).PerformClick()
             End If
         End If
     End Sub
@@ -383,7 +383,7 @@ Partial Friend Class frmMain
         btnitem = CType(sender, Button)
         ' Tag is the index into mGainCommand, so each button's Tag must match the position of its
         ' field.
-        Index = CShort(btnitem.Tag)
+        Index = btnitem.Tag
         If mGainCommand(Index).Text <> String.Empty Then
             FrontRequest = 2
             ListIndex = Index

@@ -135,7 +135,7 @@ Partial Class frmMain
                 ' Only the exact culture name "ja-JP" uses My.Settings. Every other culture reads
                 ' and writes Settings_Us, so the two stores are kept separately.
                 ' Mono passes the new value as e.OldValue; every shown setting is a Boolean.
-                If mCurrentculture.Name = "ja-JP" Then      ' 日本語環境の場合
+                If mCurrentculture.Name = My.MyApplication.CU_JP Then      ' 日本語環境の場合
                     My.Settings.Item(e.ChangedItem.Label) = Not e.ChangedItem.Value
                 Else                                        ' 他の環境の場合
                     Settings_Us.Default.Item(e.ChangedItem.Label) = Not e.ChangedItem.Value
@@ -195,7 +195,7 @@ Partial Class frmMain
         ' Indexed directly by attribute number 1..255. Index 0 is unused.
         ReDim oldBoolean(255)
 
-        If mCurrentculture.Name = "ja-JP" Then           ' 日文環境の場合
+        If mCurrentculture.Name = My.MyApplication.CU_JP Then           ' 日文環境の場合
             For colIndex = 1 To 255
                 ' ユーザーモードが存在ある　そして　パラメータインデックスは２１０ぐらい場合　
                 If (Not gblnUsrMode) And (colIndex >= 210) Then
@@ -268,7 +268,7 @@ Partial Class frmMain
         If MsgBoxResult.Yes = MsgBox(My.Resources.FRM_MAIN_MSG41, MsgBoxStyle.Information + MsgBoxStyle.YesNo) Then
             ' チェックがついている場合
             If chkInitSet.CheckState = CheckState.Checked Then
-                If mCurrentculture.Name = "ja-JP" Then          ' 日文環境の場合
+                If mCurrentculture.Name = My.MyApplication.CU_JP Then          ' 日文環境の場合
                     ' Starts at 1, so ParaDataInit(0) is never applied. The upper bound follows
                     ' the array length, not a fixed 255.
                     For intIndex = 1 To ParaDataInit.Length - 1
@@ -295,7 +295,7 @@ Partial Class frmMain
     Private Sub subsplWriteFunc()
         Dim intIndex As Integer
 
-        If mCurrentculture.Name = "ja-JP" Then           ' 日本語環境の場合
+        If mCurrentculture.Name = My.MyApplication.CU_JP Then           ' 日本語環境の場合
             ' All 255 keys are written whatever gblnUsrMode is. Boolean.ToString writes
             ' "True"/"False", which subsplReadFunc can parse back.
             For intIndex = 1 To 255

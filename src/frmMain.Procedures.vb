@@ -61,13 +61,13 @@ Partial Friend Class frmMain
 	End Sub
 	'Get Data From Serial Port
 	Private Sub Get_TestData(ByRef Index1 As Byte, ByRef Index2 As Byte, ByRef StartTime As Object)
-		Dim Reminder As Object
+		Dim Remainder As Object
 		
 		' Elapsed seconds are multiplied by four, modulo two, to blink the station. For example,
 		' 0.5 s gives 0 (normal colour) and 0.75 s gives 1 (yellow).
-		Reminder = ((Microsoft.VisualBasic.DateAndTime.Timer - TestTimer1) * 4) Mod 2
+		Remainder = ((Microsoft.VisualBasic.DateAndTime.Timer - TestTimer1) * 4) Mod 2
 		
-		If (Reminder <> 0) Then
+		If (Remainder <> 0) Then
 			Check3(Index1).BackColor = YellowColor
 		Else
 			Check3(Index1).BackColor = NormalColor
@@ -93,9 +93,9 @@ Partial Friend Class frmMain
 			TestDataEnd = 0
 		Else
 			'End
-			TestResultMean(Index1, Index2) = CInt(TestSum / TestSamp)
-			TestResultMax(Index1, Index2) = CInt(TestMax)
-			TestResultMin(Index1, Index2) = CInt(TestMin)
+			TestResultMean(Index1, Index2) = TestSum / TestSamp
+			TestResultMax(Index1, Index2) = TestMax
+			TestResultMin(Index1, Index2) = TestMin
 			TestResultSamp(Index1, Index2) = TestSamp
 			TestDataEnd = 1
 			Check3(Index1).BackColor = YellowColor
@@ -257,14 +257,14 @@ Partial Friend Class frmMain
 	Private Sub TextBoxes_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
 		Dim ObjControl As System.Windows.Forms.TextBox
 		Dim blnCheck As Boolean
-		Dim shtLen As Integer
+		Dim intLen As Integer
 		
 		ObjControl = subContObjCheck(eventSender)
-		If (IsNothing(CType(ObjControl, System.Object))) Then
+		If (IsNothing(ObjControl)) Then
 			Exit Sub
 		End If
 		
-		shtLen = ObjControl.Text.Length
+		intLen = ObjControl.Text.Length
 		If ObjControl.Name.StartsWith("_Text2") Then
 			blnCheck = fncIsDataCheck(ObjControl)
 		Else
@@ -272,10 +272,10 @@ Partial Friend Class frmMain
 		End If
 		' Only the last character is removed. Setting Text raises TextChanged again, so the
 		' shortened text is checked again until it passes or is empty.
-		If Not blnCheck And shtLen > 0 Then
+		If Not blnCheck And intLen > 0 Then
 			Dim strVal As String
 			'前の値にもどす
-			strVal = Mid(ObjControl.Text, 1, shtLen - 1)
+			strVal = Mid(ObjControl.Text, 1, intLen - 1)
 			ObjControl.Text = strVal
 			ObjControl.SelectionStart = Len(strVal)
 			Beep()
@@ -298,21 +298,21 @@ Partial Friend Class frmMain
 			' Only the values 0 to 5, 13 and 15 check a box. Any other value leaves all eight
 			' unchecked.
 			Select Case ObjControl.Text
-				Case CStr(0)
+				Case "0"
 					CntSelect1.CheckState = System.Windows.Forms.CheckState.Checked
-				Case CStr(1)
+				Case "1"
 					CntSelect2.CheckState = System.Windows.Forms.CheckState.Checked
-				Case CStr(2)
+				Case "2"
 					CntSelect3.CheckState = System.Windows.Forms.CheckState.Checked
-				Case CStr(3)
+				Case "3"
 					CntSelect4.CheckState = System.Windows.Forms.CheckState.Checked
-				Case CStr(4)
+				Case "4"
 					CntSelect5.CheckState = System.Windows.Forms.CheckState.Checked
-				Case CStr(5)
+				Case "5"
 					CntSelect6.CheckState = System.Windows.Forms.CheckState.Checked
-				Case CStr(13)
+				Case "13"
 					CntSelect7.CheckState = System.Windows.Forms.CheckState.Checked
-				Case CStr(15)
+				Case "15"
 					CntSelect8.CheckState = System.Windows.Forms.CheckState.Checked
 			End Select
 		End If
@@ -322,9 +322,9 @@ Partial Friend Class frmMain
 	Private Function subContObjCheck(ByVal objSender As Object) As Object
 		Dim objControl As Object
 		If TypeOf objSender Is System.Windows.Forms.TextBox Then
-			objControl = CType(objSender, System.Windows.Forms.TextBox)
+			objControl = objSender
 		ElseIf TypeOf objSender Is System.Windows.Forms.ComboBox Then 
-			objControl = CType(objSender, System.Windows.Forms.ComboBox)
+			objControl = objSender
 		Else
 			objControl = Nothing
 		End If
@@ -378,7 +378,7 @@ fncIsInteger_Error:
 				Return True
 			End If
 			For intSet = 2 To Len(strVal)
-				If InStr(CStr("-"), Mid(strVal, intSet, 1)) > 0 Then
+				If InStr("-", Mid(strVal, intSet, 1)) > 0 Then
 					Return False
 				End If
 			Next intSet
@@ -387,7 +387,7 @@ fncIsInteger_Error:
 		Else
 			strVal = strVal.ToUpper
 			For intSet = 1 To Len(strVal)
-				If InStr(CStr("0123456789ABCDEF"), Mid(strVal, intSet, 1)) < 1 Then
+				If InStr("0123456789ABCDEF", Mid(strVal, intSet, 1)) < 1 Then
 					Return False
 				End If
 			Next intSet
@@ -445,7 +445,7 @@ fncIsData_Error:
 		Dim i, intCols, intRows As Integer
 		Dim strRange As String
 		Dim strArrRanges As System.Array
-		Dim arryPara(7) As Paramters
+		Dim arryPara(7) As Parameters
 		Dim xlsApp As Excel.Application
 		Dim xlsBooks As Excel.Workbooks
 		Dim xlsBook As Excel.Workbook

@@ -125,7 +125,7 @@ Partial Friend Class frmMain
                 ' then a space as terminator. The receive loops below depend on both
                 ' markers.
                 MSComm1.Output = Chr(&H10) & strShowMsg & " "
-                Waite1 = Microsoft.VisualBasic.Timer
+                TxSentTime = Microsoft.VisualBasic.Timer
                 ' TxFlag 2 means sent and waiting for a reply, 1 means send on this tick, and
                 ' 0 means idle so a state may build a new request.
                 TxFlag = 2
@@ -325,7 +325,7 @@ Partial Friend Class frmMain
             End If
 
             'System setup mode No Response
-            If TxFlag > 1 And Microsoft.VisualBasic.Timer - Waite1 > 0.1 Then  '0.1 sec no response
+            If TxFlag > 1 And Microsoft.VisualBasic.Timer - TxSentTime > 0.1 Then  '0.1 sec no response
                 ' On timeout the same TxData goes out again on the next tick (TxFlag 1). The
                 ' receiver goes back to hunting for 0x10, and the miss is counted.
                 RxChars = ""
@@ -1261,7 +1261,7 @@ Partial Friend Class frmMain
                                         ' culture decides which settings class is read, so
                                         ' each ID that can appear needs a matching setting in
                                         ' both.
-                                        If mCurrentculture.Name = "ja-JP" Then
+                                        If mCurrentculture.Name = My.MyApplication.CU_JP Then
                                             '日本語NET
                                             If My.Settings("AttID_" & VB.Format(Attribute_Id, "000")) = True Then
                                                 Command14(RW_Count).Enabled = True
@@ -1320,9 +1320,9 @@ Partial Friend Class frmMain
                                 ' write.
                                 mtglbtnArry(RW_Count).Tag = ListProperty(RW_Count)
 
-                                ' marryMenuCnt picks which conversion shows the value, and
+                                ' marryShowDec picks which conversion shows the value, and
                                 ' state 32 picks its parse by the same flag.
-                                If marryMenuCnt(RW_Count) = False Then
+                                If marryShowDec(RW_Count) = False Then
                                     Text2(RW_Count).Text = funcDecToHex(GetData, mtglbtnArry(RW_Count).Tag)
                                 Else
                                     Text2(RW_Count).Text = funcHexToDec(GetData, mtglbtnArry(RW_Count).Tag).ToString()
@@ -1369,7 +1369,7 @@ Partial Friend Class frmMain
                                         mbMacID = False
                                     End If
 
-                                    If marryMenuCnt(ListIndex) = False Then
+                                    If marryShowDec(ListIndex) = False Then
                                         SetData = funcHexToDec2(Text2(ListIndex).Text, mtglbtnArry(ListIndex).Tag)
                                     Else
                                         SetData = funcHexToDec(Text2(ListIndex).Text, mtglbtnArry(ListIndex).Tag)
@@ -1426,7 +1426,7 @@ Partial Friend Class frmMain
                             Else
                                 ListProperty(ListIndex) = RxDataLength - 2
 
-                                If marryMenuCnt(ListIndex) = False Then
+                                If marryShowDec(ListIndex) = False Then
                                     Text2(ListIndex).Text = funcDecToHex(GetData, mtglbtnArry(ListIndex).Tag)
                                 Else
                                     Text2(ListIndex).Text = funcHexToDec(GetData, mtglbtnArry(ListIndex).Tag).ToString()
@@ -3656,7 +3656,7 @@ Partial Friend Class frmMain
                             ' later shows.
                             ParaDataGrid.Rows(miCellindex).Cells("DATAVALUE").Tag = GetData
                             ParaDataGrid.Rows(miCellindex).Cells("DATATYPE").Value = My.Resources.FRM_MAIN_DEC
-                            If mCurrentculture.Name = "ja-JP" Then
+                            If mCurrentculture.Name = My.MyApplication.CU_JP Then
                                 If My.Settings("AttID_" & VB.Format(RW_Count, "000")) = True Then
                                     ParaDataGrid.Rows(miCellindex).ReadOnly = False
                                 Else
@@ -3708,7 +3708,7 @@ Partial Friend Class frmMain
                             ' At least 0.1 s between export writes.
                             If Microsoft.VisualBasic.Timer - mobjWaitTimer > 0.1 Then
                                 intDataId = ParaDataGrid.Rows(RW_Count).Cells("DataID").Value
-                                If mCurrentculture.Name = "ja-JP" Then
+                                If mCurrentculture.Name = My.MyApplication.CU_JP Then
                                     ' Rows without write permission skip straight to 282.
                                     If My.Settings("AttID_" & VB.Format(intDataId, "000")) = True Then
                                         TxMessageID1 = 2

@@ -59,7 +59,7 @@ Partial Friend Class frmMain
 				ParaDataGrid.Rows(i).Cells("DATATYPE").Value = arryData(i + 1, 4)
 				ParaDataGrid.Rows(i).Cells("DATAVALUE").Tag = CLng(arryData(i + 1, 5))
 				ParaDataGrid.Rows(i).Tag = CInt(arryData(i + 1, 6))
-				If mCurrentculture.Name = "ja-JP" Then
+				If mCurrentculture.Name = My.MyApplication.CU_JP Then
 					blnWrite = My.Settings("AttID_" & Format(CInt(arryData(i + 1, 1)), "000"))
 				Else
 					blnWrite = Settings_Us.Default("AttID_" & Format(CInt(arryData(i + 1, 1)), "000"))

@@ -34,7 +34,7 @@ Partial Class frmoscillo
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.cmbVel = New System.Windows.Forms.ComboBox
         Me.cmbPos = New System.Windows.Forms.ComboBox
-        Me.cmbTql = New System.Windows.Forms.ComboBox
+        Me.cmbTlq = New System.Windows.Forms.ComboBox
         Me.cmbTime = New System.Windows.Forms.ComboBox
         Me.btnCopy = New System.Windows.Forms.Button
         Me.splcnt = New System.Windows.Forms.SplitContainer
@@ -164,16 +164,16 @@ Partial Class frmoscillo
         Me.cmbPos.Size = New System.Drawing.Size(102, 20)
         Me.cmbPos.TabIndex = 9
         '
-        'cmbTql
+        'cmbTlq
         '
-        Me.cmbTql.BackColor = System.Drawing.Color.MediumSpringGreen
-        Me.cmbTql.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cmbTql.FormattingEnabled = True
-        Me.cmbTql.Items.AddRange(New Object() {"0.1", "0.5", "1.0", "2.5", "5.0", "10.0", "25.0"})
-        Me.cmbTql.Location = New System.Drawing.Point(497, 18)
-        Me.cmbTql.Name = "cmbTql"
-        Me.cmbTql.Size = New System.Drawing.Size(102, 20)
-        Me.cmbTql.TabIndex = 10
+        Me.cmbTlq.BackColor = System.Drawing.Color.MediumSpringGreen
+        Me.cmbTlq.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbTlq.FormattingEnabled = True
+        Me.cmbTlq.Items.AddRange(New Object() {"0.1", "0.5", "1.0", "2.5", "5.0", "10.0", "25.0"})
+        Me.cmbTlq.Location = New System.Drawing.Point(497, 18)
+        Me.cmbTlq.Name = "cmbTlq"
+        Me.cmbTlq.Size = New System.Drawing.Size(102, 20)
+        Me.cmbTlq.TabIndex = 10
         '
         'cmbTime
         '
@@ -259,7 +259,7 @@ Partial Class frmoscillo
         Me.GroupBox2.Controls.Add(Me.Label2)
         Me.GroupBox2.Controls.Add(Me.Label1)
         Me.GroupBox2.Controls.Add(Me.cmbPos)
-        Me.GroupBox2.Controls.Add(Me.cmbTql)
+        Me.GroupBox2.Controls.Add(Me.cmbTlq)
         Me.GroupBox2.Controls.Add(Me.cmbTime)
         Me.GroupBox2.Controls.Add(Me.cmbVel)
         Me.GroupBox2.Location = New System.Drawing.Point(12, 60)
@@ -435,7 +435,7 @@ Partial Class frmoscillo
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
     Friend WithEvents cmbVel As System.Windows.Forms.ComboBox
     Friend WithEvents cmbPos As System.Windows.Forms.ComboBox
-    Friend WithEvents cmbTql As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbTlq As System.Windows.Forms.ComboBox
     Friend WithEvents cmbTime As System.Windows.Forms.ComboBox
     Friend WithEvents btnCopy As System.Windows.Forms.Button
     Friend WithEvents splcnt As System.Windows.Forms.SplitContainer

@@ -48,14 +48,14 @@ Public Class frmoscillo
 
     Public Sub New()
         InitializeComponent()
-        AddHandler Load, AddressOf test_Load
+        AddHandler Load, AddressOf frmoscillo_Load
     End Sub
 
     ''' <summary>Selects each scale's default, so no scale is 0 when the trace is drawn.</summary>
-    Private Sub test_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmoscillo_Load(ByVal sender As Object, ByVal e As System.EventArgs)
         cmbPos.SelectedIndex = 2
         cmbVel.SelectedIndex = 5
-        cmbTql.SelectedIndex = 3
+        cmbTlq.SelectedIndex = 3
         cmbTime.SelectedIndex = 0
     End Sub
 
@@ -314,9 +314,9 @@ Public Class frmoscillo
         End If
     End Sub
 
-    Private Sub cmbTql_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbTql.SelectedIndexChanged
-        If IsNothing(cmbTql.SelectedItem) = False Then
-            Tlq_Scale = Single.Parse(cmbTql.SelectedItem)
+    Private Sub cmbTlq_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbTlq.SelectedIndexChanged
+        If IsNothing(cmbTlq.SelectedItem) = False Then
+            Tlq_Scale = Single.Parse(cmbTlq.SelectedItem)
             picoscillo.Refresh()
         End If
     End Sub

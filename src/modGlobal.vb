@@ -6,7 +6,7 @@ Option Explicit On
 Module modGlobal
 
     ''' <summary>One sheet of the parameter workbook: attribute IDs and names, and the drive/motor sets.</summary>
-    Public Structure Paramters
+    Public Structure Parameters
         Public ArryID(,) As Object
         Public ArrayData(,) As Object
         Public SensorName As String
@@ -28,7 +28,7 @@ Module modGlobal
     Public RxChars As String = ""
     Public RxFrameChars As String = ""
     Public RtxRepeat, NoResponseRepeat As Integer
-    Public Waite1, ListTimer, ServoTimer, Prg_Timer1, TestTimer1 As Double
+    Public TxSentTime, ListTimer, ServoTimer, Prg_Timer1, TestTimer1 As Double
     Public debug1, debug2 As Integer
     Public AlarmCode As Byte
     Public AlarmRequest As Byte
@@ -80,7 +80,7 @@ Module modGlobal
     Public RW_Count, RW_Count1 As Integer
 
     'Parameter workbook and its dialogs
-    Public gDataPara() As Paramters = New Paramters() {}
+    Public gDataPara() As Parameters = New Parameters() {}
     Public gArryAttID(,) As Object = New Object(-1, -1) {}
     Public gArryDataProc() As Object = New Object(1) {}
     ''' <summary>True: administrator; False: user.</summary>

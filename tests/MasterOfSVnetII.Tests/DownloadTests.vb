@@ -84,7 +84,7 @@ Public Class DownloadTests
     <Fact>
     Public Sub FormNameDlgTakesValuesAndIdsFromOneTable()
         Using app As New App(True)
-            Dim copy As Paramters = gDataPara(0)
+            Dim copy As Parameters = gDataPara(0)
             copy.ArrayData = CType(copy.ArrayData.Clone(), Object(,))
             copy.ArrayData(5, 1) = 999
             gDataPara = gDataPara.Concat({copy}).ToArray()

@@ -63,7 +63,7 @@ Public Class EnvironmentTests
                             scope = App.Find(Of frmoscillo)()
                             Return scope IsNot Nothing
                         End Function)
-            Assert.Equal("20480 1000 2.5 20", app.Ask(Function() String.Join(" ", scope.cmbPos.Text, scope.cmbVel.Text, scope.cmbTql.Text, scope.cmbTime.Text)))
+            Assert.Equal("20480 1000 2.5 20", app.Ask(Function() String.Join(" ", scope.cmbPos.Text, scope.cmbVel.Text, scope.cmbTlq.Text, scope.cmbTime.Text)))
             scope.BeginInvoke(New Action(Sub() scope.btnWrite.PerformClick()))
             App.Choose(csv & ".old")
             App.WaitFor(Function() File.Exists(csv & ".old"))
