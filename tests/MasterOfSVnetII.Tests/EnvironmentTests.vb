@@ -80,6 +80,7 @@ Public Class EnvironmentTests
             scope.BeginInvoke(New Action(Sub() scope.btnCopy.PerformClick()))
             App.Answer()
             Assert.True(CBool(scope.Invoke(Function() Clipboard.ContainsImage())))
+            App.Act(scope, Sub() scope.btnStop.PerformClick()) ' a sample taken after End would write to the closed CSV
             App.Act(scope, Sub() scope.btnEnd.PerformClick())
             app.Until(Function() scope.IsDisposed)
         End Using

@@ -152,7 +152,7 @@ Friend NotInheritable Class App
                 End Function, seconds)
         Dim text As String = CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box))
         Act(box, Sub() box.DialogResult = result)
-        WaitFor(Function() Not box.Visible OrElse box.IsDisposed)
+        WaitFor(Function() Not box.IsHandleCreated) ' its modal loop has ended, so the next call reaches the form below
         Return text
     End Function
 
@@ -173,7 +173,7 @@ Friend NotInheritable Class App
         Dim owner As Reflection.FieldInfo = GetType(CommonDialog).GetNestedType("DialogForm", Reflection.BindingFlags.NonPublic).GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         Dim box As Form = Nothing
         WaitFor(Function()
-                    box = Forms().FirstOrDefault(Function(f) owner.DeclaringType.IsInstanceOfType(f) AndAlso f.Visible)
+                    box = Forms().FirstOrDefault(Function(f) owner.DeclaringType.IsInstanceOfType(f) AndAlso f.Visible AndAlso f.InvokeRequired)
                     Return box IsNot Nothing
                 End Function)
         Dim dialog As Object = owner.GetValue(box)
@@ -185,6 +185,7 @@ Friend NotInheritable Class App
                      End If
                      box.AcceptButton.PerformClick()
                  End Sub)
+        WaitFor(Function() Not box.IsHandleCreated)
     End Sub
 
     ''' <summary>Connects to the drive: the search opens the port, finds the drives and starts polling.</summary>
