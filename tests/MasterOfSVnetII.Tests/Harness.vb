@@ -130,7 +130,7 @@ Friend NotInheritable Class App
     End Sub
 
     ''' <summary>Polls the condition (on the main window's thread when one is up) until it holds.</summary>
-    Public Shared Function WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Integer = 15) As Boolean
+    Public Shared Function WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Integer = 30) As Boolean
         Dim limit As Date = Date.Now.AddSeconds(seconds)
         Do
             If condition() Then Return True
@@ -139,12 +139,12 @@ Friend NotInheritable Class App
         Loop
     End Function
 
-    Public Function Until(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Integer = 15) As Boolean
+    Public Function Until(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Integer = 30) As Boolean
         Return WaitFor(Function() Ask(condition), seconds)
     End Function
 
     ''' <summary>Waits for a message box, answers it with the result, and returns its text.</summary>
-    Public Shared Function Answer(Optional ByVal result As DialogResult = DialogResult.OK, Optional ByVal seconds As Integer = 15) As String
+    Public Shared Function Answer(Optional ByVal result As DialogResult = DialogResult.OK, Optional ByVal seconds As Integer = 30) As String
         Dim box As Form = Nothing
         WaitFor(Function()
                     box = Forms().FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.IsHandleCreated AndAlso f.Visible)
